@@ -1,0 +1,68 @@
+Imports System.IO
+Imports System_Ninja.routines_UI_extensions
+Imports System_Ninja.routines_language
+
+Module routines_ninjascript
+    Private countAll As Int32
+    Private itm As ListViewItem
+    Private str(2) As String
+    Private reg(1) As String
+
+    Sub execute_scripts()
+        Try
+            For Each scriptFile As String In Directory.GetFiles(ScriptsDir, "*.ninjascript", SearchOption.AllDirectories)
+                Dim isGameScript As Boolean = False
+                ' Reset for each file. Once any unticked category clears it, every later command
+                ' in that file is skipped, as nothing sets it back to True.
+                Dim cmdOK As Boolean = True
+                Dim scriptName As String = get_string("NinjaScript Entry")
+                Dim script As IO.StreamReader = New IO.StreamReader(scriptFile)
+                While script.Peek > -1
+                    Dim cmd As String = script.ReadLine.ToString
+
+                    If cmd.StartsWith("#ScriptName:") Then
+                        scriptName = cmd.Replace("#ScriptName:", "")
+                    ElseIf cmd.StartsWith("#CatTemp") Then
+                        If Not UI.boxTemp.Checked Then cmdOK = False
+                    ElseIf cmd.StartsWith("#CatGames") Then
+                        isGameScript = True
+                        If Not UI.boxGames.Checked Then cmdOK = False
+                    ElseIf cmd.StartsWith("#CatCache") Then
+                        isGameScript = True
+                        If Not UI.boxCache.Checked Then cmdOK = False
+                    ElseIf cmd.StartsWith("#CatThumbs") Then
+                        isGameScript = True
+                        If Not UI.boxThumbs.Checked Then cmdOK = False
+                    ElseIf cmd.StartsWith("#CatHistory") Then
+                        isGameScript = True
+                        If Not UI.boxHistory.Checked Then cmdOK = False
+                    ElseIf cmd.StartsWith("#CatWinLogs") Then
+                        isGameScript = True
+                        If Not UI.boxLogs.Checked Then cmdOK = False
+                    Else
+                        ' Every category tag except #CatTemp sets isGameScript, so only untagged
+                        ' or #CatTemp scripts also need boxMisc ticked.
+                        If Not isGameScript Then
+                            If Not UI.boxMisc.Checked Then cmdOK = False
+                        End If
+
+                        If cmdOK Then
+                            ParseCommand(cmd, scriptName)
+                        End If
+                    End If
+
+                    ' Keeps the form responsive between lines.
+                    Application.DoEvents()
+                End While
+
+                script.Close()
+            Next
+        Catch ex As Exception
+            ' One error ends the whole loop, so later files are not run.
+            write_error(ex.Message)
+        End Try
+
+        ' Reached after success or error, so the interface always learns the scan ended.
+        UI.scan_completed()
+    End Sub
+End Module
