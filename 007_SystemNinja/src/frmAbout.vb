@@ -28,8 +28,8 @@ Public Class frmAbout
     Private Sub frmAbout_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.btnClose.Select()
         ' The web copy is only used when no local credits file exists.
-        If My.Computer.FileSystem.FileExists(routines_ui_helper.aPath & "\credits.html") Then
-            CreditsBrowser.Navigate(routines_ui_helper.aPath & "\credits.html")
+        If My.Computer.FileSystem.FileExists(routines_UI_extensions.aPath & "\credits.html") Then
+            CreditsBrowser.Navigate(routines_UI_extensions.aPath & "\credits.html")
         Else
             CreditsBrowser.Navigate("http://content.example/updates/systemninja/credits.html")
         End If

@@ -1,4 +1,4 @@
-Imports System_Ninja.routines_ui_helper
+Imports System_Ninja.routines_UI_extensions
 Imports DevComponents.DotNetBar
 Imports System_Ninja.routines_language
 Imports System_Ninja.routines_premium
@@ -189,7 +189,7 @@ Public Class frmSettings
     Private Sub btnRegister_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRegister.Click
 
         txtLicense.Enabled = False
-        If is_product_registered(txtLicense.Text) = True Then
+        If check_product_key(txtLicense.Text) = True Then
             Label9.Text = get_string("Product registered successfully.")
         Else
             txtLicense.Enabled = True

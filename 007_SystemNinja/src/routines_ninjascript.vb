@@ -65,4 +65,21 @@ Module routines_ninjascript
         ' Reached after success or error, so the interface always learns the scan ended.
         UI.scan_completed()
     End Sub
+
+    ''' <summary>
+    ''' Runs one command line of a script: "[FILE] path" and "[DIR] path" (or "[DIR] path|pattern")
+    ''' as in the inclusion list, and "FileKeyN=" lines as in winapp2. Found junk is listed under
+    ''' the script's name.
+    ''' </summary>
+    Sub ParseCommand(ByVal cmd As String, ByVal scriptName As String)
+        If cmd.StartsWith("[FILE] ") Then
+            If File.Exists(cmd.Replace("[FILE] ", "")) Then UI.AddJunk(cmd.Replace("[FILE] ", ""), scriptName, False)
+        ElseIf cmd.StartsWith("[DIR] ") And cmd.Contains("|") Then
+            parse_filekey(cmd.Replace("[DIR] ", "FileKey1="), scriptName)
+        ElseIf cmd.StartsWith("[DIR] ") Then
+            UI.AddJunk(cmd.Replace("[DIR] ", ""), scriptName, True)
+        ElseIf cmd.StartsWith("FileKey") Then
+            parse_filekey(cmd, scriptName)
+        End If
+    End Sub
 End Module

@@ -3,6 +3,11 @@ Imports DevComponents.DotNetBar
 Module routines_premium
     Dim util As New System.Ninja.Utilities.UtilFunctions
     Friend AppName As String = "System Ninja"
+    ''' <summary>
+    ''' The branding's main panel image (panelMain); Nothing until custom.ini names one.
+    ''' </summary>
+    Friend BackgroundImage As Bitmap
+    Friend Simple_UI_Color As Color()
     Public Sub custom_skin()
         Dim InputFile As String
         Dim is_enabled As Boolean = True
@@ -30,7 +35,7 @@ Module routines_premium
                         ' Image paths are relative to the branding folder. A missing or unreadable
                         ' image throws and ends the loop.
                         panelMain = aPath & "\branding\" & panelMain.Trim(Chr(39))
-                        Dim myImage As Bitmap = CType(Image.FromFile(panelMain), Bitmap)
+                        BackgroundImage = CType(Image.FromFile(panelMain), Bitmap)
                     End If
                     If Line.StartsWith("AppIcon") Then
                         Dim app_icon As String = Line.Replace("AppIcon=", "")

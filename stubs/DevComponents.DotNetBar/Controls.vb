@@ -31,8 +31,13 @@ Namespace DevComponents.DotNetBar
             MyBase.OnMouseDown(e)
         End Sub
 
+        ''' <summary>
+        ''' Drawn flat like the library's buttons, with the text centred and never clipped away.
+        ''' </summary>
         Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
-            MyBase.OnPaint(e)
+            e.Graphics.Clear(BackColor)
+            ControlPaint.DrawBorder(e.Graphics, ClientRectangle, Color.DimGray, ButtonBorderStyle.Solid)
+            TextRenderer.DrawText(e.Graphics, Text, Font, ClientRectangle, If(Enabled, ForeColor, SystemColors.GrayText), TextFormatFlags.HorizontalCenter Or TextFormatFlags.VerticalCenter)
             If SubItems.Count > 0 Then TextRenderer.DrawText(e.Graphics, "▼", Font, New Point(Width - 22, (Height - Font.Height) \ 2), ForeColor)
         End Sub
     End Class

@@ -51,7 +51,7 @@ Namespace DevComponents.DotNetBar
         End Property
 
         Protected Overrides Function CreateView() As Control
-            Return New CheckBox With {.Appearance = Appearance.Button, .AutoCheck = False, .AutoSize = True, .FlatStyle = FlatStyle.Flat}
+            Return New CheckBox With {.Appearance = Appearance.Button, .AutoCheck = False, .AutoSize = True, .FlatStyle = FlatStyle.Flat, .ForeColor = Color.White}
         End Function
 
         Friend Overrides Sub PerformClick()
@@ -148,6 +148,7 @@ Namespace DevComponents.DotNetBar
         Private Sub ShowSelected()
             For Each item As SuperTabItem In Tabs.OfType(Of SuperTabItem)()
                 DirectCast(item.View, CheckBox).Checked = item Is m_selected
+                item.View.BackColor = If(item Is m_selected, Color.FromArgb(217, 83, 31), strip.BackColor)
                 If item.AttachedControl IsNot Nothing Then item.AttachedControl.Visible = item Is m_selected
             Next
         End Sub
