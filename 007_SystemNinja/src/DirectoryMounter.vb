@@ -37,7 +37,7 @@ Public Class DirectoryMounter
             'Get a collection of user names so that the subdirectory paths can be returned
             For Each user_path As String In IO.Directory.GetDirectories(root_alias + "\" + user_data_directory)
                 ' Keeps only the last path segment, for example "D:\Users\Public" gives "Public".
-                user_names.Add(user_path.Remove(0, user_path.LastIndexOf("\"c) + 1))
+                user_names.Add(Path.GetFileName(user_path))
             Next
         Catch ex As Exception
             API.write_error(ex)

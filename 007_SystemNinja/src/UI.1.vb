@@ -12,6 +12,10 @@ Partial Public Class UI
 
     Private Sub UI_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         If routines_language.language = "" Then routines_language.language = routines_language.get_system_language()
+        ' The results list's columns: path, size and type. translate_strings sets their captions.
+        lb.Columns.Add("", CInt(lb.Width * 0.6), HorizontalAlignment.Left)
+        lb.Columns.Add("", CInt(lb.Width * 0.15), HorizontalAlignment.Left)
+        lb.Columns.Add("", CInt(lb.Width * 0.22), HorizontalAlignment.Left)
         routines_language.translate_strings()
         custom_skin()
     End Sub

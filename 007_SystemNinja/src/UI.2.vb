@@ -223,29 +223,29 @@ Partial Public Class UI
             For Each subdirectory As String In Directory.GetDirectories(rootFolder)
                 '#################### mac junk ############################
                 If boxMac.Checked Then
-                    ' Folder rules match on the case-sensitive end of the full path. Folders are
+                    ' Folder rules match the folder's own name, case-sensitively. Folders are
                     ' added with a trailing backslash and True, while files throughout are added
                     ' with False.
-                    If subdirectory.EndsWith("\__MACOSX") Then
+                    If Path.GetFileName(subdirectory) = "__MACOSX" Then
                         AddJunk(subdirectory + "\", routines_language.get_string("Mac Archive Metadata", ""), True)
                     End If
-                    If subdirectory.EndsWith("\.fseventsd") Then
+                    If Path.GetFileName(subdirectory) = ".fseventsd" Then
                         AddJunk(subdirectory + "\", routines_language.get_string("Mac File System Events Daemon Cache", ""), True)
                     End If
-                    If subdirectory.EndsWith("\.TemporaryItems") Then
+                    If Path.GetFileName(subdirectory) = ".TemporaryItems" Then
                         AddJunk(subdirectory + "\", routines_language.get_string("Mac Temporary Storage", ""), True)
                     End If
-                    If subdirectory.EndsWith("\._Temporary Items") Then
+                    If Path.GetFileName(subdirectory) = "._Temporary Items" Then
                         AddJunk(subdirectory + "\", routines_language.get_string("Mac Temporary Storage", ""), True)
                     End If
-                    If subdirectory.EndsWith("\.Trashes") Then
+                    If Path.GetFileName(subdirectory) = ".Trashes" Then
                         AddJunk(subdirectory + "\", routines_language.get_string("Mac Recycle Bin", ""), True)
                     End If
                 End If
                 '##################### Misc ############################
                 If boxMisc.Checked Then
                     ' Any of these three folder names is listed under the same label.
-                    If subdirectory.EndsWith("\.thumbnails") Or subdirectory.EndsWith("\.webviews") Or subdirectory.EndsWith("\.AppleDouble") Then
+                    If Path.GetFileName(subdirectory) = ".thumbnails" Or Path.GetFileName(subdirectory) = ".webviews" Or Path.GetFileName(subdirectory) = ".AppleDouble" Then
                         AddJunk(subdirectory + "\", routines_language.get_string("Temporary Image Folder", ""), True)
                     End If
                 End If
@@ -350,9 +350,9 @@ Partial Public Class UI
                     If (System.IO.Path.GetExtension(file) = ".DS_Store") Then
                         AddJunk(file, routines_language.get_string("Mac File Cache", ""), False)
                     End If
-                    ' The leading backslash limits this to a file named exactly
-                    ' "._.TemporaryItems", not one that merely ends with that text.
-                    If file.EndsWith("\._.TemporaryItems") Then
+                    ' Only a file named exactly "._.TemporaryItems", not one that merely ends
+                    ' with that text.
+                    If Path.GetFileName(file) = "._.TemporaryItems" Then
                         AddJunk(file, routines_language.get_string("Mac Temporary File", ""), False)
                     End If
                     If (System.IO.Path.GetExtension(file) = ".icns") Then

@@ -139,6 +139,23 @@ Partial Public Class UI
     End Sub
 
 
+    ''' <summary>
+    ''' Scans each location, then the browsers' junk on the mounted drives unless the browser is
+    ''' being skipped, then runs the rule files and scripts on the UI thread. execute_scripts ends
+    ''' with scan_completed. A cancelled scan stops after the folder it is in.
+    ''' </summary>
+    Private Sub AnalysisWorker_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles AnalysisWorker.DoWork
+        For Each location As String In e.Argument
+            ScanFiles(location, "*")
+            If AnalysisWorker.CancellationPending Then Exit Sub
+        Next
+        If cross_thread_data.CleanBrowser("Opera") Then GetOperaJunk()
+        If cross_thread_data.CleanBrowser("IE") Then GetInternetExplorerJunk()
+        If AnalysisWorker.CancellationPending Then Exit Sub
+        Invoke(New ExecuteScripts(AddressOf UI_Thread_Scripts_Exec))
+        Invoke(New ExecuteScripts(AddressOf execute_scripts))
+    End Sub
+
     Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelete.Click
 
         Dim files_to_be_removed As New List(Of ListViewItem)
@@ -152,9 +169,9 @@ Partial Public Class UI
 
         End If
 
-        ' Deletion goes ahead only when continue_removal is True. For "Delete Files", or with the
-        ' confirmation turned off, no dialog is shown and the flag's current value decides.
-        If frmDeletionWarning.continue_removal = True Then
+        ' "Delete Files" always goes ahead. "Delete Everything" goes ahead only when continue_removal
+        ' is True; with the confirmation turned off no dialog is shown and its last value decides.
+        If delete_everything = False Or frmDeletionWarning.continue_removal = True Then
 
             btnDelete.Enabled = False
             btnScan.Enabled = False
@@ -265,6 +282,17 @@ Partial Public Class UI
         sort_listview(lb, e)
     End Sub
 
+    ''' <summary>
+    ''' With rows selected only they are deleted, without a selection everything is.
+    ''' </summary>
+    Private Sub lb_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lb.SelectedIndexChanged
+        If lb.SelectedItems.Count > 0 Then
+            btnDelete.Text = routines_language.get_string("Delete Files")
+        Else
+            btnDelete.Text = routines_language.get_string("Delete Everything")
+        End If
+    End Sub
+
     Private Sub mnuJunk_Opening(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles mnuJunk.Opening
 
         ' The menu is offered only for exactly one selected row while no scan runs. Otherwise it
@@ -301,6 +329,26 @@ Partial Public Class UI
     End Sub
 
 
+    ''' <summary>
+    ''' Back to drive mode: the reverse of btnFolder_Click.
+    ''' </summary>
+    Private Sub btnDrive_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDrive.Click
+        If btnDrive.Checked = False Then
+            btnFolder.Checked = False
+            btnDrive.Checked = True
+            boxFolders.Visible = False
+            boxCookies.Enabled = True
+            boxCache.Enabled = True
+            boxHistory.Enabled = True
+            boxCookies.Checked = True
+            boxCache.Checked = True
+            boxHistory.Checked = True
+            lblScanResults.Location = New Point(2, 265)
+            lblResults.Location = New Point(2, 278)
+            Me.Height = Me.Height - 17
+        End If
+    End Sub
+
     Private Sub btnLogo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Process.Start("https://callemex.com?ref=systemninja")
     End Sub
@@ -325,6 +373,33 @@ Partial Public Class UI
 
         tooltip_translated.Show(routines_language.get_string("The selected file type was successfully added to the ignore list. It will not be detected in future scans."), ProgressBar, 2000)
 
+    End Sub
+
+    Private Sub mnuDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuDelete.Click
+        btnDelete.PerformClick()
+    End Sub
+
+    Private Sub mnuIgnore_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuIgnore.Click
+        For Each list_item As ListViewItem In get_listview_items(lb, True)
+            exclusion_set(list_item.SubItems(0).Text)
+            list_item.Remove()
+        Next
+        tooltip_translated.Show(routines_language.get_string("The selected file was successfully added to the ignore list. It will not be detected in future scans."), ProgressBar, 2000)
+    End Sub
+
+    Private Sub OpenContainingFolderToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenContainingFolderToolStripMenuItem.Click
+        Try
+            For Each list_item As ListViewItem In lb.SelectedItems
+                Process.Start(Path.GetDirectoryName(list_item.SubItems(0).Text))
+            Next
+        Catch ex As Exception
+            write_error(ex)
+            display_tooltip_alert(routines_language.get_string("The file or folder specified may no longer exist."))
+        End Try
+    End Sub
+
+    Private Sub mnuSaveJunkList_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSaveJunkList.Click
+        save_log(lb)
     End Sub
 
     Public Sub setProgress(ByVal percentage As Integer)

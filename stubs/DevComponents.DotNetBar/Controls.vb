@@ -16,9 +16,11 @@ Namespace DevComponents.DotNetBar
         Public Property ImageTextSpacing As Integer
         Public Property Tooltip As String = ""
         Public ReadOnly Property SubItems As New ItemCollection
+        Private dropped_down As Boolean
 
         Protected Overrides Sub OnMouseDown(ByVal e As MouseEventArgs)
             If SubItems.Count > 0 AndAlso e.X > Width - 24 Then
+                dropped_down = True
                 Dim menu As New ContextMenuStrip
                 For Each item As BaseItem In SubItems
                     Dim entry As New ToolStripMenuItem(item.Text, Nothing, Sub(sender, args) item.PerformClick())
@@ -29,6 +31,17 @@ Namespace DevComponents.DotNetBar
                 Exit Sub
             End If
             MyBase.OnMouseDown(e)
+        End Sub
+
+        ''' <summary>
+        ''' A press on the arrow opens the menu and is not a click of the button.
+        ''' </summary>
+        Protected Overrides Sub OnClick(ByVal e As EventArgs)
+            If dropped_down Then
+                dropped_down = False
+                Exit Sub
+            End If
+            MyBase.OnClick(e)
         End Sub
 
         ''' <summary>

@@ -88,7 +88,7 @@ Namespace DevComponents.DotNetBar
             If m_view IsNot Nothing Then m_view.Text = ViewText()
         End Sub
 
-        Friend Overridable Sub PerformClick()
+        Public Overridable Sub PerformClick()
             RaiseEvent Click(Me, EventArgs.Empty)
         End Sub
     End Class
@@ -168,7 +168,7 @@ Namespace DevComponents.DotNetBar
             Return If(m_value, OnText, OffText)
         End Function
 
-        Friend Overrides Sub PerformClick()
+        Public Overrides Sub PerformClick()
             Value = Not Value
             MyBase.PerformClick()
         End Sub

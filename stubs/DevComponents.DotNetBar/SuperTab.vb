@@ -54,7 +54,7 @@ Namespace DevComponents.DotNetBar
             Return New CheckBox With {.Appearance = Appearance.Button, .AutoCheck = False, .AutoSize = True, .FlatStyle = FlatStyle.Flat, .ForeColor = Color.White}
         End Function
 
-        Friend Overrides Sub PerformClick()
+        Public Overrides Sub PerformClick()
             If Owner IsNot Nothing Then Owner.SelectedTab = Me
             MyBase.PerformClick()
         End Sub

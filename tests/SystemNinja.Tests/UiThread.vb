@@ -50,6 +50,7 @@ Public Module UiThread
         Dim folder As String = NewFolder()
         System_Ninja.routines_UI_extensions.aPath = folder
         System_Ninja.routines_UI_extensions.ApplicationDirectory = folder
+        System_Ninja.routines_UI_extensions.ScriptsDir = Directory.CreateDirectory(folder & "/scripts").FullName
         System_Ninja.routines_UI_extensions.debug_mode = True
         System_Ninja.routines_premium.AppName = "System Ninja"
         System_Ninja.My.MyProject.Forms.UI = Nothing
@@ -65,10 +66,70 @@ Public Module UiThread
     End Function
 
     ''' <summary>
+    ''' Raises a control's event the way a key press or a click on it would (On... is protected).
+    ''' </summary>
+    Public Sub Raise(ByVal control As Control, ByVal method As String, ByVal args As EventArgs)
+        control.GetType().GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, {args})
+    End Sub
+
+    ''' <summary>
     ''' What the program logged as errors since the window was made.
     ''' </summary>
     Public Function ErrorLog() As String
         Dim log As String = System_Ninja.routines_UI_extensions.aPath & "\debug-errors.log"
         Return If(File.Exists(log), File.ReadAllText(log), "")
     End Function
+End Module
+
+''' <summary>
+''' Answers the modal dialogs the program opens, as a user would, from a timer that runs inside the
+''' dialog's own message loop.
+''' </summary>
+Public Module Dialogs
+    ''' <summary>
+    ''' Runs answer on the next modal form that opens.
+    ''' </summary>
+    Public Sub WhenDialogOpens(ByVal answer As Action(Of Form))
+        Dim known As List(Of Form) = Application.OpenForms.Cast(Of Form)().ToList()
+        Dim timer As New Windows.Forms.Timer With {.Interval = 50}
+        AddHandler timer.Tick, Sub()
+                                   Dim dialog As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(form) form.Modal AndAlso Not known.Contains(form))
+                                   If dialog Is Nothing Then Exit Sub
+                                   timer.Stop()
+                                   answer(dialog)
+                               End Sub
+        timer.Start()
+    End Sub
+
+    ''' <summary>
+    ''' The file or folder dialog that a dialog window belongs to (Mono's dialogs are forms).
+    ''' </summary>
+    Private Function Owner(ByVal dialog As Form) As CommonDialog
+        Return dialog.GetType().GetField("owner", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(dialog)
+    End Function
+
+    Private Function Field(ByVal dialog As FileDialog, ByVal name As String) As Control
+        Return GetType(FileDialog).GetField(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(dialog)
+    End Function
+
+    ''' <summary>
+    ''' Picks the folder in the next folder browser and presses OK.
+    ''' </summary>
+    Public Sub ChooseFolder(ByVal folder As String)
+        WhenDialogOpens(Sub(dialog)
+                            DirectCast(Owner(dialog), FolderBrowserDialog).SelectedPath = folder
+                            dialog.DialogResult = DialogResult.OK
+                        End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Types the file name into the next open or save dialog and presses its Open/Save button.
+    ''' </summary>
+    Public Sub ChooseFile(ByVal file As String)
+        WhenDialogOpens(Sub(dialog)
+                            Dim chooser As FileDialog = Owner(dialog)
+                            Field(chooser, "fileNameComboBox").Text = file
+                            DirectCast(Field(chooser, "openSaveButton"), Button).PerformClick()
+                        End Sub)
+    End Sub
 End Module

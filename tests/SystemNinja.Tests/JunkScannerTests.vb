@@ -1,0 +1,187 @@
+Imports System.Drawing
+Imports System.IO
+Imports Xunit
+
+Public Class JunkScannerTests
+
+    ''' <summary>
+    ''' A folder with one of each kind of junk the folder scan finds, and files that are not junk.
+    ''' </summary>
+    Private Shared Function JunkFolder() As String
+        Dim folder As String = NewFolder()
+        For Each name As String In {"a.tmp", "Thumbs.db", "Desktop.ini", ".DS_Store", "file_id.diz", "notes.txt", "__MACOSX/meta", "cache/CACHEDIR.TAG", "cache/sub/c.bin", "docs/report.txt"}
+            Directory.CreateDirectory(Path.GetDirectoryName(Path.Combine(folder, name)))
+            File.WriteAllText(Path.Combine(folder, name), "x")
+        Next
+        File.WriteAllBytes(Path.Combine(folder, "x.dmp"), New Byte(2047) {})
+        Directory.CreateDirectory(Path.Combine(folder, "empty"))
+        Return folder
+    End Function
+
+    Private Shared Function Listed(ByVal window As System_Ninja.UI) As Dictionary(Of String, String)
+        Return window.lb.Items.Cast(Of ListViewItem)().ToDictionary(Function(item) Path.GetFileName(item.Text.TrimEnd("\"c)), Function(item) item.SubItems(2).Text)
+    End Function
+
+    <Fact>
+    Public Sub ScanFolderListsExactlyTheJunkWithSizesTypesAndHeader()
+        OnUi(Sub()
+                 Dim window As System_Ninja.UI = NewWindow()
+                 Dim folder As String = JunkFolder()
+                 window.btnFolder.PerformClick()
+                 window.boxFolders.Checked = True
+                 window.boxFolderConfig.Checked = True
+                 ChooseFolder(folder)
+                 window.btnScan.PerformClick()
+                 WaitFor(Function() window.btnScan.Text = "Scan For Junk")
+                 Dim found As Dictionary(Of String, String) = Listed(window)
+                 Assert.Equal(New Dictionary(Of String, String) From {{"a.tmp", "Temporary File"}, {"Thumbs.db", "Thumbnail Cache"}, {"Desktop.ini", "Folder Config File"}, {".DS_Store", "Mac File Cache"}, {"x.dmp", "Memory Dump"}, {"file_id.diz", "Torrent Tag"}, {"empty", "Empty Folder"}, {"__MACOSX", "Mac Archive Metadata"}}, found)
+                 Assert.Equal("2.00 KiB", window.lb.Items.Cast(Of ListViewItem)().First(Function(item) item.Text.EndsWith("x.dmp")).SubItems(1).Text)
+                 Assert.Equal("8 Files Found (0MiB)", window.lb.Columns(0).Text)
+                 Assert.Equal("", ErrorLog())
+             End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Scans the folder in folder mode, as the Scan Folder item and the folder browser do.
+    ''' </summary>
+    Private Shared Sub ScanFolder(ByVal window As System_Ninja.UI, ByVal folder As String)
+        If Not window.btnFolder.Checked Then window.btnFolder.PerformClick()
+        ChooseFolder(folder)
+        window.btnScan.PerformClick()
+        WaitFor(Function() window.btnScan.Text = "Scan For Junk" And Not window.AnalysisWorker.IsBusy)
+    End Sub
+
+    <Fact>
+    Public Sub ScanFolderWithNoBoxTickedListsNothing()
+        OnUi(Sub()
+                 Dim window As System_Ninja.UI = NewWindow()
+                 window.btnFolder.PerformClick()
+                 For Each box As CheckBox In window.pnlSettings.Controls.OfType(Of CheckBox)()
+                     box.Checked = False
+                 Next
+                 ScanFolder(window, JunkFolder())
+                 Assert.Equal(0, window.lb.Items.Count)
+                 Assert.Equal("", ErrorLog())
+             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DriveModeListsOperaJunkRuleEntriesAndScriptLinesOfAMountedDrive()
+        OnUi(Sub()
+                 Dim window As System_Ninja.UI = NewWindow()
+                 Dim drive As String = NewFolder()
+                 Dim cache As String = Path.Combine(drive, "Users/bob/AppData/Local/Opera/Opera/cache/f1")
+                 Directory.CreateDirectory(cache)
+                 File.WriteAllText(Path.Combine(cache, "page.cache"), "x")
+                 Directory.CreateDirectory(Path.Combine(drive, "logs"))
+                 File.WriteAllText(Path.Combine(drive, "logs/app.log"), "x")
+                 File.WriteAllText(Path.Combine(drive, "logs/keep.txt"), "x")
+                 File.WriteAllText(Path.Combine(drive, "logs/old.bak"), "x")
+                 File.WriteAllLines(System_Ninja.routines_UI_extensions.ApplicationDirectory & "/scripts/winapp2.rules", {"[Test App *]", "Detect=" & drive, "FileKey1=" & drive & "/logs|*.log", "", "[Missing App *]", "Detect=" & drive & "/nothing", "FileKey1=" & drive & "/logs|*.txt", ""})
+                 File.WriteAllLines(System_Ninja.routines_UI_extensions.ScriptsDir & "/backup.ninjascript", {"#ScriptName:Backups", "FileKey1=" & drive & "/logs|*.bak"})
+                 window.lbInclude.Items.Add("[MOUNT]" & drive)
+                 window.cboDriveMode.Text = "Only scan the system drive"
+                 window.btnScan.PerformClick()
+                 WaitFor(Function() window.btnScan.Text = "Scan For Junk" And Not window.AnalysisWorker.IsBusy)
+                 Assert.Equal(New Dictionary(Of String, String) From {{"page.cache", "Opera Cache"}, {"app.log", "Test App "}, {"old.bak", "Backups"}}, Listed(window))
+             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CancelStopsTheScanAndTheButtonReadsScanForJunkAgain()
+        OnUi(Sub()
+                 Dim window As System_Ninja.UI = NewWindow()
+                 Dim folder As String = NewFolder()
+                 For number As Integer = 1 To 300
+                     Directory.CreateDirectory(folder & "/" & number)
+                     File.WriteAllText(folder & "/" & number & "/a.tmp", "x")
+                 Next
+                 window.btnFolder.PerformClick()
+                 ChooseFolder(folder)
+                 window.btnScan.PerformClick()
+                 Assert.Equal("Cancel", window.btnScan.Text)
+                 window.btnScan.PerformClick()
+                 Assert.Equal("Scan For Junk", window.btnScan.Text)
+                 WaitFor(Function() Not window.AnalysisWorker.IsBusy)
+                 Assert.False(window.AnalysisWorker.IsBusy)
+                 Assert.InRange(window.lb.Items.Count, 0, 10)
+             End Sub)
+    End Sub
+
+    Private Shared Function Row(ByVal window As System_Ninja.UI, ByVal name As String) As ListViewItem
+        Return window.lb.Items.Cast(Of ListViewItem)().First(Function(item) item.Text.TrimEnd("\"c).EndsWith(name))
+    End Function
+
+    Private Shared Sub Delete(ByVal window As System_Ninja.UI)
+        window.btnDelete.PerformClick()
+        WaitFor(Function() window.lb.Enabled And Not window.DeleteWorker.IsBusy)
+    End Sub
+
+    <Fact>
+    Public Sub DeleteFilesRemovesTheSelectionAndDeleteEverythingTheRestOnlyAfterTheWarning()
+        OnUi(Sub()
+                 Dim window As System_Ninja.UI = NewWindow()
+                 Dim folder As String = JunkFolder()
+                 ScanFolder(window, folder)
+                 Row(window, "a.tmp").Selected = True
+                 Assert.Equal("Delete Files", window.btnDelete.Text)
+                 Delete(window)
+                 Assert.False(File.Exists(folder & "/a.tmp"))
+                 Assert.Equal(5, window.lb.Items.Count)
+                 Assert.Equal("Delete Everything", window.btnDelete.Text)
+
+                 WhenDialogOpens(Sub(dialog) DirectCast(dialog, System_Ninja.frmDeletionWarning).boxCancel.PerformClick())
+                 Delete(window)
+                 Assert.True(File.Exists(folder & "/x.dmp"))
+                 Assert.Equal(5, window.lb.Items.Count)
+
+                 Row(window, "x.dmp").Selected = True
+                 Delete(window)
+                 Assert.False(File.Exists(folder & "/x.dmp"))
+
+                 WhenDialogOpens(Sub(dialog) DirectCast(dialog, System_Ninja.frmDeletionWarning).btnRemove.PerformClick())
+                 Delete(window)
+                 Assert.Equal(0, window.lb.Items.Count)
+                 Assert.False(File.Exists(folder & "/Thumbs.db"))
+                 Assert.False(Directory.Exists(folder & "/__MACOSX"))
+                 Assert.True(File.Exists(folder & "/notes.txt"))
+             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ResultsMenuDeletesIgnoresSavesSearchesAndSorts()
+        OnUi(Sub()
+                 Dim window As System_Ninja.UI = NewWindow()
+                 Dim folder As String = JunkFolder()
+                 ScanFolder(window, folder)
+                 Row(window, "a.tmp").Selected = True
+                 window.mnuDelete.PerformClick()
+                 WaitFor(Function() window.lb.Enabled And Not window.DeleteWorker.IsBusy)
+                 Assert.False(File.Exists(folder & "/a.tmp"))
+
+                 Row(window, "Thumbs.db").Selected = True
+                 window.mnuIgnore.PerformClick()
+                 Row(window, "file_id.diz").Selected = True
+                 window.IgnoreSpecificProgramsToolStripMenuItem.PerformClick()
+                 Assert.Equal({folder & "/Thumbs.db", "Torrent Tag"}, window.lbIgnore.Items.Cast(Of String)())
+
+                 Dim list As String = folder & "/list.log"
+                 ChooseFile(list)
+                 window.mnuSaveJunkList.PerformClick()
+                 Assert.Contains(folder & "/x.dmp  {2.00 KiB}", File.ReadAllLines(list))
+
+                 Raise(window.lb, "OnKeyDown", New KeyEventArgs(Keys.Control Or Keys.F))
+                 Assert.True(window.txtSearch.Visible)
+                 window.txtSearch.Text = "x.dmp"
+                 Assert.Equal(Color.LightGoldenrodYellow, Row(window, "x.dmp").BackColor)
+                 Assert.Equal(Color.White, Row(window, ".DS_Store").BackColor)
+
+                 Raise(window.lb, "OnColumnClick", New ColumnClickEventArgs(1))
+                 Assert.EndsWith("x.dmp", window.lb.Items(window.lb.Items.Count - 1).Text)
+
+                 ScanFolder(window, folder)
+                 Assert.Equal({".DS_Store", "__MACOSX", "x.dmp"}, Listed(window).Keys.OrderBy(Function(name) name, StringComparer.Ordinal))
+             End Sub)
+    End Sub
+
+End Class
