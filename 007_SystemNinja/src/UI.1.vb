@@ -9,6 +9,11 @@ Partial Public Class UI
     Friend show_browser_close_dialog As Boolean = True
     Friend support_url As String = "http://forum.example/forum"
     Friend subscription_email_address As String
+    ''' <summary>
+    ''' The licensing server the subscription e-mail check asks; the setting licensing_server in
+    ''' the program's .config replaces the address.
+    ''' </summary>
+    Friend licensing_server As String = If(Configuration.ConfigurationManager.AppSettings("licensing_server"), "https://licensing.example")
 
     Private Sub UI_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         If routines_language.language = "" Then routines_language.language = routines_language.get_system_language()
@@ -16,6 +21,12 @@ Partial Public Class UI
         lb.Columns.Add("", CInt(lb.Width * 0.6), HorizontalAlignment.Left)
         lb.Columns.Add("", CInt(lb.Width * 0.15), HorizontalAlignment.Left)
         lb.Columns.Add("", CInt(lb.Width * 0.22), HorizontalAlignment.Left)
+        ' Every localizations\lang.NAME.locale file offers the language NAME.
+        If Directory.Exists(ApplicationDirectory & "\localizations") Then
+            For Each locale As String In Directory.GetFiles(ApplicationDirectory & "\localizations", "lang.*.locale")
+                cboLanguage.Items.Add(Path.GetFileName(locale).Replace("lang.", "").Replace(".locale", ""))
+            Next
+        End If
         routines_language.translate_strings()
         custom_skin()
     End Sub

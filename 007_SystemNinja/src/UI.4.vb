@@ -308,7 +308,7 @@ Partial Public Class UI
             btnCheckEmail.Enabled = False
             Dim wClient As New WebClient()
 
-            Dim response As New StreamReader(wClient.OpenRead("https://licensing.example/license.php?email=" & Uri.EscapeDataString(txtEmailAddress.Text)))
+            Dim response As New StreamReader(wClient.OpenRead(licensing_server & "/license.php?email=" & Uri.EscapeDataString(txtEmailAddress.Text)))
 
 
             If response.ReadToEnd() = "active" Then

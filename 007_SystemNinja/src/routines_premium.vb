@@ -35,12 +35,12 @@ Module routines_premium
                         ' Image paths are relative to the branding folder. A missing or unreadable
                         ' image throws and ends the loop.
                         panelMain = aPath & "\branding\" & panelMain.Trim(Chr(39))
-                        BackgroundImage = CType(Image.FromFile(panelMain), Bitmap)
+                        BackgroundImage = CType(Image.FromFile(panelMain.Replace("\", IO.Path.DirectorySeparatorChar)), Bitmap)
                     End If
                     If Line.StartsWith("AppIcon") Then
                         Dim app_icon As String = Line.Replace("AppIcon=", "")
                         app_icon = aPath & "\branding\" & app_icon.Trim(Chr(39))
-                        Dim myIcon As Bitmap = CType(Image.FromFile(app_icon), Bitmap)
+                        Dim myIcon As Bitmap = CType(Image.FromFile(app_icon.Replace("\", IO.Path.DirectorySeparatorChar)), Bitmap)
                     End If
                     If Line.StartsWith("Theme") Then
                         ' Theme lines must match exactly, quotes included. Any other value leaves

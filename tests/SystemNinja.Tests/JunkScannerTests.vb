@@ -4,21 +4,7 @@ Imports Xunit
 
 Public Class JunkScannerTests
 
-    ''' <summary>
-    ''' A folder with one of each kind of junk the folder scan finds, and files that are not junk.
-    ''' </summary>
-    Private Shared Function JunkFolder() As String
-        Dim folder As String = NewFolder()
-        For Each name As String In {"a.tmp", "Thumbs.db", "Desktop.ini", ".DS_Store", "file_id.diz", "notes.txt", "__MACOSX/meta", "cache/CACHEDIR.TAG", "cache/sub/c.bin", "docs/report.txt"}
-            Directory.CreateDirectory(Path.GetDirectoryName(Path.Combine(folder, name)))
-            File.WriteAllText(Path.Combine(folder, name), "x")
-        Next
-        File.WriteAllBytes(Path.Combine(folder, "x.dmp"), New Byte(2047) {})
-        Directory.CreateDirectory(Path.Combine(folder, "empty"))
-        Return folder
-    End Function
-
-    Private Shared Function Listed(ByVal window As System_Ninja.UI) As Dictionary(Of String, String)
+    Friend Shared Function Listed(ByVal window As System_Ninja.UI) As Dictionary(Of String, String)
         Return window.lb.Items.Cast(Of ListViewItem)().ToDictionary(Function(item) Path.GetFileName(item.Text.TrimEnd("\"c)), Function(item) item.SubItems(2).Text)
     End Function
 
@@ -44,7 +30,7 @@ Public Class JunkScannerTests
     ''' <summary>
     ''' Scans the folder in folder mode, as the Scan Folder item and the folder browser do.
     ''' </summary>
-    Private Shared Sub ScanFolder(ByVal window As System_Ninja.UI, ByVal folder As String)
+    Friend Shared Sub ScanFolder(ByVal window As System_Ninja.UI, ByVal folder As String)
         If Not window.btnFolder.Checked Then window.btnFolder.PerformClick()
         ChooseFolder(folder)
         window.btnScan.PerformClick()

@@ -29,18 +29,14 @@ Public Class MainWindowTests
     <Fact>
     Public Sub BrandingNamesTheWindowAndHidesATabButIgnoresAnUnknownTheme()
         OnUi(Sub()
-                 Dim folder As String = NewFolder()
-                 Directory.CreateDirectory(folder & "/branding")
-                 File.WriteAllLines(folder & "/branding/custom.ini", {"AppName='Cleaner'", "HideTab:Tools", "Theme='NoSuchTheme'"})
-                 System_Ninja.My.MyProject.Forms.UI = Nothing
-                 Dim style As eStyle = System_Ninja.My.MyProject.Forms.UI.StyleManager1.ManagerStyle
-                 System_Ninja.routines_UI_extensions.aPath = folder
-                 Dim window As System_Ninja.UI = System_Ninja.My.MyProject.Forms.UI
-                 window.Show()
+                 Dim window As System_Ninja.UI = NewWindow(Sub(folder)
+                                                               Directory.CreateDirectory(folder & "/branding")
+                                                               File.WriteAllLines(folder & "/branding/custom.ini", {"AppName='Cleaner'", "HideTab:Tools", "Theme='NoSuchTheme'"})
+                                                           End Sub)
                  Assert.Equal("Cleaner", window.Text)
                  Assert.False(window.tabTools.Visible)
                  Assert.True(window.tabStartup.Visible)
-                 Assert.Equal(style, window.StyleManager1.ManagerStyle)
+                 Assert.Equal(eStyle.Office2016, window.StyleManager1.ManagerStyle)
              End Sub)
     End Sub
 

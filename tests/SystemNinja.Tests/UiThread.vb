@@ -44,15 +44,18 @@ Public Module UiThread
 
     ''' <summary>
     ''' A fresh main window, shown, started from an empty folder as the working and program folder,
-    ''' with errors logged there (debug mode).
+    ''' with errors logged there (debug mode). prepare may put files into the folder first.
     ''' </summary>
-    Public Function NewWindow() As System_Ninja.UI
+    Public Function NewWindow(Optional ByVal prepare As Action(Of String) = Nothing) As System_Ninja.UI
         Dim folder As String = NewFolder()
         System_Ninja.routines_UI_extensions.aPath = folder
         System_Ninja.routines_UI_extensions.ApplicationDirectory = folder
         System_Ninja.routines_UI_extensions.ScriptsDir = Directory.CreateDirectory(folder & "/scripts").FullName
         System_Ninja.routines_UI_extensions.debug_mode = True
         System_Ninja.routines_premium.AppName = "System Ninja"
+        System_Ninja.routines_premium.BackgroundImage = Nothing
+        System_Ninja.routines_language.language = ""
+        If prepare IsNot Nothing Then prepare(folder)
         System_Ninja.My.MyProject.Forms.UI = Nothing
         Dim window As System_Ninja.UI = System_Ninja.My.MyProject.Forms.UI
         window.Show()
@@ -62,6 +65,20 @@ Public Module UiThread
     Public Function NewFolder() As String
         Dim folder As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(folder)
+        Return folder
+    End Function
+
+    ''' <summary>
+    ''' A folder with one of each kind of junk the folder scan finds, and files that are not junk.
+    ''' </summary>
+    Public Function JunkFolder() As String
+        Dim folder As String = NewFolder()
+        For Each name As String In {"a.tmp", "Thumbs.db", "Desktop.ini", ".DS_Store", "file_id.diz", "notes.txt", "__MACOSX/meta", "cache/CACHEDIR.TAG", "cache/sub/c.bin", "docs/report.txt"}
+            Directory.CreateDirectory(Path.GetDirectoryName(Path.Combine(folder, name)))
+            File.WriteAllText(Path.Combine(folder, name), "x")
+        Next
+        File.WriteAllBytes(Path.Combine(folder, "x.dmp"), New Byte(2047) {})
+        Directory.CreateDirectory(Path.Combine(folder, "empty"))
         Return folder
     End Function
 
@@ -111,6 +128,23 @@ Public Module Dialogs
     Private Function Field(ByVal dialog As FileDialog, ByVal name As String) As Control
         Return GetType(FileDialog).GetField(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(dialog)
     End Function
+
+    Public Sub ClickButton(ByVal parent As Control, ByVal text As String)
+        For Each child As Control In parent.Controls
+            If TypeOf child Is Button AndAlso child.Text = text Then DirectCast(child, Button).PerformClick()
+            ClickButton(child, text)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Answers the next message box with the named button and keeps its text in shown.
+    ''' </summary>
+    Public Sub AnswerMessageBox(ByVal button As String, ByVal shown As List(Of String))
+        WhenDialogOpens(Sub(dialog)
+                            shown.Add(dialog.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(dialog))
+                            ClickButton(dialog, button)
+                        End Sub)
+    End Sub
 
     ''' <summary>
     ''' Picks the folder in the next folder browser and presses OK.
