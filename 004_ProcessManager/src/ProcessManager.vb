@@ -152,7 +152,9 @@ Public Class ProcessManager
                     Application.DoEvents()
 
                     Threading.Thread.Sleep(10)
-                Catch ex As ArgumentException
+                Catch ex As Exception When TypeOf ex Is ArgumentException OrElse TypeOf ex Is InvalidOperationException
+                    ' The process has ended: it is gone (ArgumentException), or it exited while being
+                    ' read (InvalidOperationException).
                     Try
                         lvitem.Remove()
                         Dim process_id As Integer = extract_numbers(ex.Message)
@@ -237,7 +239,8 @@ Public Class ProcessManager
 
     Private Sub KillAllInstancesToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles KillAllInstancesToolStripMenuItem.Click
         Dim ki As Integer = 0
-        For Each proc As Process In Process.GetProcessesByName(lvProcess.SelectedItems.Item(0).Text.Replace(".exe", ""))
+        ' The row's Tag holds the bare process name; its text may carry the window title.
+        For Each proc As Process In Process.GetProcessesByName(lvProcess.SelectedItems.Item(0).Tag)
             Try
                 proc.Kill()
                 ki += 1
@@ -245,7 +248,7 @@ Public Class ProcessManager
                 MessageBoxEx.Show(translate_string("Could not kill process:") & " " & proc.ProcessName & ".exe - " & ex.Message)
             End Try
         Next
-        MessageBoxEx.Show(ki.ToString & " " & translate_string("instances of") & " " & lvProcess.SelectedItems.Item(0).Text.Replace(".exe", "") & translate_string(".exe were killed"))
+        MessageBoxEx.Show(ki.ToString & " " & translate_string("instances of") & " " & lvProcess.SelectedItems.Item(0).Tag & translate_string(".exe were killed"))
     End Sub
 
     Private Sub ForceQuitToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ForceQuitToolStripMenuItem.Click

@@ -15,9 +15,9 @@ Public Class Form1
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Clears the columns first so they are not added a second time.
         lbStartup.Columns.Clear()
-        Me.lbStartup.Columns.Add(plugin_call_string("Item"), 145, HorizontalAlignment.Left)
-        Me.lbStartup.Columns.Add(plugin_call_string("Type"), 100, HorizontalAlignment.Left)
-        Me.lbStartup.Columns.Add(plugin_call_string("File"), 240, HorizontalAlignment.Left)
+        Me.lbStartup.Columns.Add(translate_string("Item"), 145, HorizontalAlignment.Left)
+        Me.lbStartup.Columns.Add(translate_string("Type"), 100, HorizontalAlignment.Left)
+        Me.lbStartup.Columns.Add(translate_string("File"), 240, HorizontalAlignment.Left)
         startup_items_scan()
     End Sub
 
@@ -34,10 +34,10 @@ Public Class Form1
                     ' "C:\Windows\Tasks\foo.job" becomes "foo.job". This length must change if the
                     ' folder path does.
                     str(0) = foundFile.Remove(0, 17)
-                    str(1) = plugin_call_string("Scheduled Task")
-                    str(2) = plugin_call_string("Data not available")
+                    str(1) = translate_string("Scheduled Task")
+                    str(2) = translate_string("Data not available")
                     itm = New ListViewItem(str)
-                    itm.Tag = plugin_call_string(recog.GetDetails(foundFile))
+                    itm.Tag = translate_string(recog.GetDetails(foundFile))
                     lbStartup.Items.Add(itm)
                 End If
             Next
@@ -48,14 +48,14 @@ Public Class Form1
                 ' Only files with no extension count as tasks here. Entries that GetDetails
                 ' reports as unknown are left out.
                 If System.IO.Path.GetExtension(foundFile) = "" Then
-                    If Not recog.GetDetails(foundFile) = plugin_call_string("Unknown Item.") Then
+                    If Not recog.GetDetails(foundFile) = translate_string("Unknown Item.") Then
                         ' Strips the 26-character prefix "C:\Windows\System32\Tasks\", so
                         ' "C:\Windows\System32\Tasks\Foo" becomes "Foo".
                         str(0) = foundFile.Remove(0, 26)
-                        str(1) = plugin_call_string("Scheduled Task")
-                        str(2) = plugin_call_string("Data not available")
+                        str(1) = translate_string("Scheduled Task")
+                        str(2) = translate_string("Data not available")
                         itm = New ListViewItem(str)
-                        itm.Tag = plugin_call_string(recog.GetDetails(foundFile))
+                        itm.Tag = translate_string(recog.GetDetails(foundFile))
                         lbStartup.Items.Add(itm)
                     End If
                 End If
@@ -69,13 +69,13 @@ Public Class Form1
                 If Not foundFile.EndsWith("desktop.ini") Then
                     Dim name As String = foundFile.Replace(startupfolder & "\", "")
                     str(0) = name
-                    str(1) = plugin_call_string("User Startup")
+                    str(1) = translate_string("User Startup")
                     If foundFile.EndsWith(".lnk") Then
-                        str(2) = plugin_call_string("Data not available")
+                        str(2) = translate_string("Data not available")
                     End If
                     itm = New ListViewItem(str)
                     ' Passes the bare file name, whereas task entries pass the full path.
-                    itm.Tag = plugin_call_string(recog.GetDetails(name))
+                    itm.Tag = translate_string(recog.GetDetails(name))
                     lbStartup.Items.Add(itm)
                 End If
             Next
@@ -87,15 +87,16 @@ Public Class Form1
                 If Not foundFile.EndsWith("desktop.ini") Then
                     Dim name As String = foundFile.Replace(startupfolder & "\", "")
                     str(0) = name
-                    str(1) = plugin_call_string("Common Startup")
-                    str(2) = plugin_call_string("Data not available")
+                    str(1) = translate_string("Common Startup")
+                    str(2) = translate_string("Data not available")
                     itm = New ListViewItem(str)
-                    itm.Tag = plugin_call_string(recog.GetDetails(name))
+                    itm.Tag = translate_string(recog.GetDetails(name))
                     lbStartup.Items.Add(itm)
                 End If
             Next
         End If
         'Begin HKLM Rundata
+        On Error Resume Next
         regkey = Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True)
         Dim keys = regkey.GetValueNames()
         For i = 0 To UBound(regkey.GetValueNames())
@@ -104,7 +105,6 @@ Public Class Form1
             add_item(regkey.GetValueNames()(i), "HKLM:Run", regkey.GetValue(regkey.GetValueNames()(i)).ToString.Trim(""""c))
         Next
         'Begin Wow64 HKLM Rundata
-        On Error Resume Next
         regkey = Registry.LocalMachine.OpenSubKey("Software\WOW6432Node\Microsoft\Windows\CurrentVersion\Run", True)
         keys = regkey.GetValueNames()
         For i = 0 To UBound(regkey.GetValueNames())
@@ -167,10 +167,10 @@ Public Class Form1
             Exit Sub
         Else
             str(0) = itemName
-            str(1) = plugin_call_string(RunType)
+            str(1) = translate_string(RunType)
             str(2) = itemData
             itm = New ListViewItem(str)
-            itm.Tag = plugin_call_string(recog.GetDetails(itemName))
+            itm.Tag = translate_string(recog.GetDetails(itemName))
             lbStartup.Items.Add(itm)
         End If
     End Sub
@@ -198,7 +198,7 @@ Public Class Form1
             If selMod.Selected() Then
                 ' These labels must match the translated text written into column 1 by the scan.
                 ' Otherwise no branch matches and nothing is removed.
-                If Type = plugin_call_string("HKLM:Run") Or Type = plugin_call_string("HKCU:Run") Then
+                If Type = translate_string("HKLM:Run") Or Type = translate_string("HKCU:Run") Then
                     On Error Resume Next
                     ' The listed hive is not trusted. The value name is deleted from all four Run
                     ' keys, because deduplication may have merged them into one row. Missing keys
@@ -212,7 +212,7 @@ Public Class Form1
                     ' Only the first selected item is handled. The list does not allow
                     ' multi-select.
                     Exit Sub
-                ElseIf Type = plugin_call_string("HKLM:RunOnce") Or Type = plugin_call_string("HKCU:RunOnce") Then
+                ElseIf Type = translate_string("HKLM:RunOnce") Or Type = translate_string("HKCU:RunOnce") Then
                     On Error Resume Next
                     My.Computer.Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\RunOnce", True).DeleteValue(selMod_Name)
                     My.Computer.Registry.LocalMachine.OpenSubKey("Software\WOW6432Node\Microsoft\Windows\CurrentVersion\RunOnce", True).DeleteValue(selMod_Name)
@@ -221,9 +221,9 @@ Public Class Form1
                     selMod.Remove()
                     Me.Cursor = Cursors.Default
                     Exit Sub
-                ElseIf Type.StartsWith(plugin_call_string("User Startup")) Or Type.StartsWith(plugin_call_string("Common Startup")) Then
+                ElseIf Type.StartsWith(translate_string("User Startup")) Or Type.StartsWith(translate_string("Common Startup")) Then
                     On Error Resume Next
-                    If Type.StartsWith(plugin_call_string("Common Startup")) Then
+                    If Type.StartsWith(translate_string("Common Startup")) Then
                         My.Computer.FileSystem.DeleteFile("C:\ProgramData\Microsoft\Windows\Start Menu\Programs\Startup\" + selMod_Name)
                     Else
                         My.Computer.FileSystem.DeleteFile(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + "\Microsoft\Windows\Start Menu\Programs\Startup\" + selMod_Name)
@@ -231,7 +231,7 @@ Public Class Form1
                     selMod.Remove()
                     Me.Cursor = Cursors.Default
                     Exit Sub
-                ElseIf Type.StartsWith(plugin_call_string("Scheduled Task")) Then
+                ElseIf Type.StartsWith(translate_string("Scheduled Task")) Then
                     On Error Resume Next
                     ' The name alone does not say which task folder it came from, so both are
                     ' tried.
@@ -290,7 +290,7 @@ Public Class Form1
                     frmStartup.populate(iName, iPath, iDesc, iRegKey)
                 End If
             Catch ex As NullReferenceException
-                MessageBox.Show(plugin_call_string("System Ninja could not access data associated with this startup item."), plugin_call_string("Null Reference Error Encountered"), MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show(translate_string("System Ninja could not access data associated with this startup item."), translate_string("Null Reference Error Encountered"), MessageBoxButtons.OK, MessageBoxIcon.Error)
                 lvw.Remove()
             End Try
         Next

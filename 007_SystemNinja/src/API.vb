@@ -185,8 +185,8 @@ Public Class API
 
         'Remove them from the master list
         For Each setting In my_settings
-            If plugin_settings.Contains(setting) Then
-                plugin_settings.Remove(setting)
+            If plugin_settings.Contains("[" & System.Reflection.Assembly.GetCallingAssembly().GetName().Name & "]" & setting) Then
+                plugin_settings.Remove("[" & System.Reflection.Assembly.GetCallingAssembly().GetName().Name & "]" & setting)
             End If
         Next
 

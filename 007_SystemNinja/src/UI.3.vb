@@ -477,7 +477,7 @@ Partial Public Class UI
                         Dim current_folder As String = System.IO.Path.GetDirectoryName(infile)
                         current_folder.Trim("\")
                         ' This keeps the last path segment, e.g. ...\plugins\Foo gives "Foo".
-                        current_folder = current_folder.Remove(0, current_folder.LastIndexOf("\") + 1)
+                        current_folder = current_folder.Remove(0, current_folder.LastIndexOf(System.IO.Path.DirectorySeparatorChar) + 1)
                         Dim plugin_folder As String = plugin_name.ToString()
 
                         ' Assembly.ToString() gives the full name. The text before its first comma
@@ -491,7 +491,7 @@ Partial Public Class UI
                         ' A plugin without a matching .png beside it is not listed at all. The
                         ' full assembly name serves as both the image key and the item's image.
                         If System.IO.File.Exists(infile.Replace(".dll", ".png")) Then
-                            Dim plugin_icon As Bitmap = Image.FromFile(infile.Replace(".dll", ".png"))
+                            Dim plugin_icon As Bitmap = Image.FromStream(System.IO.File.OpenRead(infile.Replace(".dll", ".png")))
                             ExecutableImages.Images.Add(plugin_folder, plugin_icon)
                             lvTools.Items.Add(current_folder, plugin_folder)
                         End If

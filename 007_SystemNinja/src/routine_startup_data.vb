@@ -192,7 +192,32 @@ Module routine_startup_data
 
     End Function
 
+    ''' <summary>
+    ''' The Run and RunOnce keys under WOW6432Node, where 32-bit programs write on 64-bit Windows.
+    ''' Their values get the types of the keys they mirror.
+    ''' </summary>
     Private Sub read_x64_registry_startups()
+        For Each key As String In {"Run", "RunOnce"}
+            Try
+                regKey = Registry.LocalMachine.OpenSubKey("Software\WOW6432Node\Microsoft\Windows\CurrentVersion\" & key, True)
+
+                For i = 0 To UBound(regKey.GetValueNames)
+                    add_item(regKey.GetValueNames(i), "HKLM:" & key, regKey.GetValue(regKey.GetValueNames(i)).ToString.Trim(Chr(34)))
+                Next
+            Catch ex As Exception
+                write_error(ex)
+            End Try
+
+            Try
+                regKey = Registry.CurrentUser.OpenSubKey("Software\WOW6432Node\Microsoft\Windows\CurrentVersion\" & key, True)
+
+                For i = 0 To UBound(regKey.GetValueNames)
+                    add_item(regKey.GetValueNames(i), "HKCU:" & key, regKey.GetValue(regKey.GetValueNames(i)).ToString.Trim(Chr(34)))
+                Next
+            Catch ex As Exception
+                write_error(ex)
+            End Try
+        Next
     End Sub
 
     Private Sub read_x86_registry_startups()

@@ -58,6 +58,51 @@ Public Module UiThread
         Return window
     End Function
 
+    ''' <summary>
+    ''' Waits off the UI thread, for up to 30 seconds, until the condition holds on it: for forms whose
+    ''' own loop keeps the UI thread busy, and only pumps messages between its passes.
+    ''' </summary>
+    Public Sub WaitOnUi(ByVal condition As Func(Of Boolean))
+        Dim deadline As Date = Date.Now.AddSeconds(30)
+        Do Until CBool(host.Invoke(condition)) OrElse Date.Now > deadline
+            Thread.Sleep(100)
+        Loop
+    End Sub
+
+    ''' <summary>
+    ''' Runs the action on the UI thread, answering the file dialogs it opens with the file name and
+    ''' closing its message boxes. Returns the texts of the message boxes.
+    ''' </summary>
+    Public Function Answering(ByVal fileName As String, ByVal action As Action) As List(Of String)
+        Dim messages As New List(Of String)
+        OnUi(Sub()
+                 Dim timer As New System.Windows.Forms.Timer With {.Interval = 100}
+                 AddHandler timer.Tick, Sub()
+                                            For Each form As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                                Dim text As Reflection.FieldInfo = form.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                                                If text IsNot Nothing Then
+                                                    messages.Add(CStr(text.GetValue(form)))
+                                                    form.Close()
+                                                ElseIf form.Modal AndAlso TypeOf form.AcceptButton Is Button Then
+                                                    form.Controls.OfType(Of ComboBox)().First(Function(box) box.DropDownStyle = ComboBoxStyle.DropDown).Text = fileName
+                                                    DirectCast(form.AcceptButton, Button).PerformClick()
+                                                End If
+                                            Next
+                                        End Sub
+                 timer.Start()
+                 action()
+                 timer.Stop()
+             End Sub)
+        Return messages
+    End Function
+
+    ''' <summary>
+    ''' The runnable folder the build puts together, with its modules and plug-ins.
+    ''' </summary>
+    Public Function AppFolder() As String
+        Return Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "app"))
+    End Function
+
     Public Function NewFolder() As String
         Dim folder As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(folder)
