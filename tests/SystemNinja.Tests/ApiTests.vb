@@ -94,7 +94,7 @@ Public Class ApiTests
                  NewWindow()
                  Using run As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Run")
                      run.SetValue("Adobe ARM", """/opt/adobe/arm.exe""")
-                     run.SetValue("MyApp", "/opt/myapp")
+                     run.SetValue("NinjaTestApp", "/opt/myapp")
                  End Using
                  Dim rows As List(Of ListViewItem) = API.GetStartupItemsAsListViewItems()
                  Dim adobe As ListViewItem = rows.Single(Function(row) row.Text = "Adobe ARM")
@@ -103,16 +103,16 @@ Public Class ApiTests
 
                  Dim junk As List(Of String) = API.DeleteJunkStartups(True)
                  Assert.Contains("Adobe ARM", junk)
-                 Assert.DoesNotContain("MyApp", junk)
+                 Assert.DoesNotContain("NinjaTestApp", junk)
                  Assert.Contains("Adobe ARM", API.GetStartupItems().Select(Function(item) item.ItemName))
                  Assert.Contains("Adobe ARM", API.DeleteJunkStartups(False))
                  Dim names As List(Of String) = API.GetStartupItems().Select(Function(item) item.ItemName).ToList()
                  Assert.DoesNotContain("Adobe ARM", names)
-                 Assert.Contains("MyApp", names)
+                 Assert.Contains("NinjaTestApp", names)
 
-                 Assert.False(API.DeleteStartupItem("No Such Type", "MyApp"))
-                 Assert.True(API.DeleteStartupItem("HKCU:Run", "MyApp"))
-                 Assert.DoesNotContain("MyApp", API.GetStartupItems().Select(Function(item) item.ItemName))
+                 Assert.False(API.DeleteStartupItem("No Such Type", "NinjaTestApp"))
+                 Assert.True(API.DeleteStartupItem("HKCU:Run", "NinjaTestApp"))
+                 Assert.DoesNotContain("NinjaTestApp", API.GetStartupItems().Select(Function(item) item.ItemName))
              End Sub)
     End Sub
 

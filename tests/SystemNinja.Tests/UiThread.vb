@@ -24,6 +24,11 @@ Public Module UiThread
         thread.IsBackground = True
         thread.Start()
         ready.WaitOne()
+        ' Closing every form before the test domain unloads ends the forms' own loops and the thread.
+        AddHandler AppDomain.CurrentDomain.DomainUnload, Sub()
+                                                             form.Invoke(New Action(AddressOf Application.Exit))
+                                                             thread.Join(10000)
+                                                         End Sub
         Return form
     End Function
 
@@ -82,7 +87,7 @@ Public Module UiThread
         OnUi(Sub()
                  Dim timer As New System.Windows.Forms.Timer With {.Interval = 100}
                  AddHandler timer.Tick, Sub()
-                                            For Each form As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                            For Each form As Form In Application.OpenForms.Cast(Of Form)().Where(Function(open) open.Visible).ToList()
                                                 Dim text As Reflection.FieldInfo = form.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                                                 If text IsNot Nothing Then
                                                     messages.Add(CStr(text.GetValue(form)))
