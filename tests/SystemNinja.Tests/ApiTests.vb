@@ -13,14 +13,14 @@ Public Class ApiTests
     Public Sub SettingsAreKeptForTheCallingAssemblyAndHandedBackOnce()
         OnUi(Sub()
                  NewWindow()
-                 routines_UI_extensions.plugin_settings.Add("[FileRenamer]a|b")
+                 routines_UI_extensions.plugin_settings.Add("[OtherAddOn]a|b")
                  API.addSetting("x=1")
                  API.addSetting("x=1")
                  API.addSetting("y=2")
                  API.removeSetting("y=2")
                  Assert.Equal({"x=1"}, API.getAssemblySettings())
                  Assert.Empty(API.getAssemblySettings())
-                 Assert.Equal({"[FileRenamer]a|b"}, routines_UI_extensions.plugin_settings)
+                 Assert.Equal({"[OtherAddOn]a|b"}, routines_UI_extensions.plugin_settings)
              End Sub)
     End Sub
 

@@ -59,6 +59,7 @@ Public Module UiThread
         System_Ninja.routines_UI_extensions.debug_mode = True
         System_Ninja.routines_premium.AppName = "System Ninja"
         System_Ninja.routines_premium.BackgroundImage = Nothing
+        System_Ninja.routines_UI_extensions.plugin_settings.Clear()
         System_Ninja.routines_language.language = ""
         If prepare IsNot Nothing Then prepare(folder)
         System_Ninja.My.MyProject.Forms.UI = Nothing
