@@ -152,8 +152,7 @@ Public Class JunkScannerTests
                  Assert.Equal({folder & "/Thumbs.db", "Torrent Tag"}, window.lbIgnore.Items.Cast(Of String)())
 
                  Dim list As String = folder & "/list.log"
-                 ChooseFile(list)
-                 window.mnuSaveJunkList.PerformClick()
+                 Answering(list, AddressOf window.mnuSaveJunkList.PerformClick)
                  Assert.Contains(folder & "/x.dmp  {2.00 KiB}", File.ReadAllLines(list))
 
                  Raise(window.lb, "OnKeyDown", New KeyEventArgs(Keys.Control Or Keys.F))

@@ -42,8 +42,7 @@ Public Class OptionsTests
                                                            End Sub)
                  window.lbInclude.Items.Add("[DIR] " & junk & "|*.tmp|RECURSE")
                  Open(window, window.tabIgnore)
-                 ChooseFile(junk & "/one.tmp")
-                 window.btnAdd.PerformClick()
+                 Answering(junk & "/one.tmp", AddressOf window.btnAdd.PerformClick)
                  ChooseFolder(junk & "/sub")
                  window.btnAddFolder.PerformClick()
                  Dim offered As New List(Of String)
@@ -80,8 +79,7 @@ Public Class OptionsTests
                  Next
                  Dim window As System_Ninja.UI = NewWindow()
                  Open(window, window.tabInclusions)
-                 ChooseFile(junk & "/a.bin")
-                 window.btnIncludeFile.PerformClick()
+                 Answering(junk & "/a.bin", AddressOf window.btnIncludeFile.PerformClick)
                  For Each inclusion As String() In {({"whole", "", ""}), ({"logs", "*.log", ""}), ({"deep", "*.log", "RECURSE"})}
                      WhenDialogOpens(Sub(dialog)
                                          Dim include As System_Ninja.frmIncludeFolder = dialog

@@ -176,11 +176,7 @@ Public Module Dialogs
         Return dialog.GetType().GetField("owner", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(dialog)
     End Function
 
-    Private Function Field(ByVal dialog As FileDialog, ByVal name As String) As Control
-        Return GetType(FileDialog).GetField(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(dialog)
-    End Function
-
-    Public Sub ClickButton(ByVal parent As Control, ByVal text As String)
+    Private Sub ClickButton(ByVal parent As Control, ByVal text As String)
         For Each child As Control In parent.Controls
             If TypeOf child Is Button AndAlso child.Text = text Then DirectCast(child, Button).PerformClick()
             ClickButton(child, text)
@@ -204,17 +200,6 @@ Public Module Dialogs
         WhenDialogOpens(Sub(dialog)
                             DirectCast(Owner(dialog), FolderBrowserDialog).SelectedPath = folder
                             dialog.DialogResult = DialogResult.OK
-                        End Sub)
-    End Sub
-
-    ''' <summary>
-    ''' Types the file name into the next open or save dialog and presses its Open/Save button.
-    ''' </summary>
-    Public Sub ChooseFile(ByVal file As String)
-        WhenDialogOpens(Sub(dialog)
-                            Dim chooser As FileDialog = Owner(dialog)
-                            Field(chooser, "fileNameComboBox").Text = file
-                            DirectCast(Field(chooser, "openSaveButton"), Button).PerformClick()
                         End Sub)
     End Sub
 End Module
