@@ -100,7 +100,7 @@ Partial Public Class UI
         swiSimpleMode.Enabled = True
         Cursor = Cursors.Default
         btnDelete.Enabled = lb.Items.Count > 0
-        btnDelete.Text = routines_language.get_string(If(lb.SelectedItems.Count > 0, "Delete Files", "Delete Everything"))
+        lb_SelectedIndexChanged(lb, EventArgs.Empty)
     End Sub
 
     Private Sub show_search_bar(ByVal show As Boolean)
