@@ -14,7 +14,7 @@ namespace SystemNinjaShortcut
             var exe    = Assembly.GetEntryAssembly().Location;
             var exeDir = Path.GetDirectoryName(exe);
             // Path is built beside the launcher, e.g. C:\Tools\System Ninja.exe.
-            var target = exeDir + "\\System Ninja.exe";
+            var target = Path.Combine(exeDir, "System Ninja.exe");
 
             if (File.Exists(target)) {
                 Process.Start(target);

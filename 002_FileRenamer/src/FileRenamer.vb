@@ -80,6 +80,8 @@ Public Class FileRenamer
                         Dim newFileName As String = IO.Path.GetFileName(file).Replace(item.SubItems(0).Text, item.SubItems(1).Text)
                         ' RenameFile takes a bare name, so the file stays in its folder.
                         My.Computer.FileSystem.RenameFile(file, newFileName)
+                        ' The next rule works on the renamed file.
+                        file = IO.Path.Combine(IO.Path.GetDirectoryName(file), newFileName)
                         files_renamed += 1
                         ' The scan runs on the UI thread, so pending messages are pumped to keep
                         ' the window responsive.

@@ -67,7 +67,7 @@ Public Class Form1
             For Each foundFile As String In My.Computer.FileSystem.GetFiles(startupfolder, FileIO.SearchOption.SearchTopLevelOnly)
                 ' desktop.ini is folder metadata, not a startup entry.
                 If Not foundFile.EndsWith("desktop.ini") Then
-                    Dim name As String = foundFile.Replace(startupfolder & "\", "")
+                    Dim name As String = Path.GetFileName(foundFile)
                     str(0) = name
                     str(1) = translate_string("User Startup")
                     If foundFile.EndsWith(".lnk") Then
@@ -85,7 +85,7 @@ Public Class Form1
         If Directory.Exists(startupfolder) Then
             For Each foundFile As String In My.Computer.FileSystem.GetFiles(startupfolder, FileIO.SearchOption.SearchTopLevelOnly)
                 If Not foundFile.EndsWith("desktop.ini") Then
-                    Dim name As String = foundFile.Replace(startupfolder & "\", "")
+                    Dim name As String = Path.GetFileName(foundFile)
                     str(0) = name
                     str(1) = translate_string("Common Startup")
                     str(2) = translate_string("Data not available")

@@ -5,7 +5,7 @@ Public Class frmDeletionWarning
     Friend continue_removal As Boolean = True
 
     Private Sub btnRemove_Click(sender As Object, e As EventArgs) Handles btnRemove.Click
-        If routines_UI_extensions.show_delete_file_confirmation Then routines_UI_extensions.show_delete_file_confirmation = False
+        If boxDontShowAgain.Checked Then routines_UI_extensions.show_delete_file_confirmation = False
         Me.continue_removal = True
         Me.Close()
     End Sub

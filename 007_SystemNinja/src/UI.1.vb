@@ -16,6 +16,8 @@ Partial Public Class UI
     Friend licensing_server As String = If(Configuration.ConfigurationManager.AppSettings("licensing_server"), "https://licensing.example")
 
     Private Sub UI_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+        ' The language saved before the last restart comes first, then the system's.
+        If routines_language.language = "" Then routines_language.language = My.Settings.language
         If routines_language.language = "" Then routines_language.language = routines_language.get_system_language()
         ' The results list's columns: path, size and type. translate_strings sets their captions.
         lb.Columns.Add("", CInt(lb.Width * 0.6), HorizontalAlignment.Left)
@@ -41,7 +43,7 @@ Partial Public Class UI
             If cross_thread_data.ExcludeItem(path) Or cross_thread_data.ExcludeItem(category) Or cross_thread_data.FileAlreadyDetected(path) Then Exit Sub
             cross_thread_data.add_file(path)
             Dim size As Double = If(isFolder, GetContentsSize(path), New FileInfo(path).Length)
-            Dim item As New ListViewItem(New String() {path, FormatNumber(size / 1024, 2) & " KiB", category})
+            Dim item As New ListViewItem(New String() {path, FormatNumber(size / 1024, 2, , , TriState.False), category})
             item.ImageKey = junk_icon(category)
             If lb.InvokeRequired Then
                 lb.Invoke(New AddItem(AddressOf add_junk_item), item, size.ToString())

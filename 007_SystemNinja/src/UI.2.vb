@@ -451,7 +451,7 @@ Partial Public Class UI
                 If scan_line.Contains("|") Then
                     parse_filekey(scan_line.Replace("[DIR] ", "FileKey1="), routines_language.get_string("Included Directory", ""))
                 Else
-                    AddJunk(scan_line.Replace("[DIR] ", ""), routines_language.get_string("Included Folder", ""), True)
+                    AddJunk(scan_line.Replace("[DIR] ", "") & "\", routines_language.get_string("Included Folder", ""), True)
                 End If
             End If
         Next

@@ -758,6 +758,9 @@ Partial Public Class UI
         ' Only a switch away from English is applied live through translate_strings. Every other
         ' change needs a restart.
         If cboLanguage.Text <> "English" Then routines_language.language = cboLanguage.Text
+        ' Kept for the next start, English included.
+        My.Settings.language = cboLanguage.Text
+        My.Settings.Save()
         If old_language <> cboLanguage.Text Then
             If old_language = "English" Then
                 Call routines_language.translate_strings()

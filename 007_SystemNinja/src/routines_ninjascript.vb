@@ -77,7 +77,7 @@ Module routines_ninjascript
         ElseIf cmd.StartsWith("[DIR] ") And cmd.Contains("|") Then
             parse_filekey(cmd.Replace("[DIR] ", "FileKey1="), scriptName)
         ElseIf cmd.StartsWith("[DIR] ") Then
-            UI.AddJunk(cmd.Replace("[DIR] ", ""), scriptName, True)
+            UI.AddJunk(cmd.Replace("[DIR] ", "") & "\", scriptName, True)
         ElseIf cmd.StartsWith("FileKey") Then
             parse_filekey(cmd, scriptName)
         End If

@@ -7,14 +7,6 @@ Namespace DevComponents.DotNetBar
 
     Public Class SuperTabStripSelectedTabChangedEventArgs
         Inherits EventArgs
-
-        Public ReadOnly Property OldValue As BaseItem
-        Public ReadOnly Property NewValue As BaseItem
-
-        Public Sub New(ByVal oldValue As BaseItem, ByVal newValue As BaseItem)
-            Me.OldValue = oldValue
-            Me.NewValue = newValue
-        End Sub
     End Class
 
     Public Class SuperTabControlBox
@@ -129,10 +121,9 @@ Namespace DevComponents.DotNetBar
             End Get
             Set(ByVal value As SuperTabItem)
                 If value Is m_selected Then Exit Property
-                Dim old As SuperTabItem = m_selected
                 m_selected = value
                 ShowSelected()
-                If Not initializing Then RaiseEvent SelectedTabChanged(Me, New SuperTabStripSelectedTabChangedEventArgs(old, value))
+                If Not initializing Then RaiseEvent SelectedTabChanged(Me, New SuperTabStripSelectedTabChangedEventArgs())
             End Set
         End Property
 

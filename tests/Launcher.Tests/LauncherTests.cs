@@ -57,7 +57,7 @@ public class LauncherTests
             Thread.Sleep(100);
             domain.DoCallBack(ReadMessageBox);
         }
-        Assert.Equal("Could not find 'System Ninja.exe' in: " + dir + "\\System Ninja.exe", domain.GetData("message"));
+        Assert.Equal("Could not find 'System Ninja.exe' in: " + Path.Combine(dir, "System Ninja.exe"), domain.GetData("message"));
     }
 
     [Fact]
@@ -68,11 +68,11 @@ public class LauncherTests
         Environment.SetEnvironmentVariable("LAUNCH_MARKER", marker);
         var options = new CompilerParameters { GenerateExecutable = true, OutputAssembly = Path.Combine(dir, "System Ninja.exe") };
         var result = new CSharpCodeProvider().CompileAssemblyFromSource(options,
-            "class P { static void Main() { System.IO.File.WriteAllText(System.Environment.GetEnvironmentVariable(\"LAUNCH_MARKER\"), \"started\"); } }");
+            "class P { static void Main() { System.IO.File.WriteAllText(System.Environment.GetEnvironmentVariable(\"LAUNCH_MARKER\"), System.AppDomain.CurrentDomain.BaseDirectory); } }");
         Assert.False(result.Errors.HasErrors);
 
         Launch(dir);
-        for (int i = 0; i < 200 && !File.Exists(marker); i++) Thread.Sleep(100);
-        Assert.True(File.Exists(marker));
+        for (int i = 0; i < 200 && (!File.Exists(marker) || File.ReadAllText(marker) == ""); i++) Thread.Sleep(100);
+        Assert.Equal(dir, File.ReadAllText(marker).TrimEnd('/'));
     }
 }

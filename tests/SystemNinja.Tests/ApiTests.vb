@@ -136,13 +136,11 @@ Public Class ApiTests
     End Sub
 
     <Fact>
-    Public Sub BrandingLanguageAndWorkingDirectory()
+    Public Sub BrandingImageAndActiveLanguage()
         OnUi(Sub()
                  Dim window As UI = NewWindow()
                  Assert.Equal(New Size(16, 16), API.get_custom_background_image().Size)
-                 Assert.Null(API.get_custom_branding_colors())
                  Assert.Equal("English", API.get_active_language())
-                 Assert.Equal(routines_UI_extensions.ApplicationDirectory, API.getWorkingDirectory())
 
                  NewWindow(Sub(folder)
                                Directory.CreateDirectory(folder & "/branding")

@@ -21,7 +21,7 @@ Public Class JunkScannerTests
                  WaitFor(Function() window.btnScan.Text = "Scan For Junk")
                  Dim found As Dictionary(Of String, String) = Listed(window)
                  Assert.Equal(New Dictionary(Of String, String) From {{"a.tmp", "Temporary File"}, {"Thumbs.db", "Thumbnail Cache"}, {"Desktop.ini", "Folder Config File"}, {".DS_Store", "Mac File Cache"}, {"x.dmp", "Memory Dump"}, {"file_id.diz", "Torrent Tag"}, {"empty", "Empty Folder"}, {"__MACOSX", "Mac Archive Metadata"}}, found)
-                 Assert.Equal("2.00 KiB", window.lb.Items.Cast(Of ListViewItem)().First(Function(item) item.Text.EndsWith("x.dmp")).SubItems(1).Text)
+                 Assert.Equal("2.00", window.lb.Items.Cast(Of ListViewItem)().First(Function(item) item.Text.EndsWith("x.dmp")).SubItems(1).Text)
                  Assert.Equal("8 Files Found (0MiB)", window.lb.Columns(0).Text)
                  Assert.Equal("", ErrorLog())
              End Sub)
@@ -127,6 +127,7 @@ Public Class JunkScannerTests
 
                  WhenDialogOpens(Sub(dialog) DirectCast(dialog, System_Ninja.frmDeletionWarning).btnRemove.PerformClick())
                  Delete(window)
+                 Assert.True(System_Ninja.routines_UI_extensions.show_delete_file_confirmation)
                  Assert.Equal(0, window.lb.Items.Count)
                  Assert.False(File.Exists(folder & "/Thumbs.db"))
                  Assert.False(Directory.Exists(folder & "/__MACOSX"))
@@ -139,6 +140,7 @@ Public Class JunkScannerTests
         OnUi(Sub()
                  Dim window As System_Ninja.UI = NewWindow()
                  Dim folder As String = JunkFolder()
+                 File.WriteAllBytes(folder & "/big.dmp", New Byte(1048575) {})
                  ScanFolder(window, folder)
                  Row(window, "a.tmp").Selected = True
                  window.mnuDelete.PerformClick()
@@ -153,7 +155,7 @@ Public Class JunkScannerTests
 
                  Dim list As String = folder & "/list.log"
                  Answering(list, AddressOf window.mnuSaveJunkList.PerformClick)
-                 Assert.Contains(folder & "/x.dmp  {2.00 KiB}", File.ReadAllLines(list))
+                 Assert.Contains(folder & "/x.dmp  {2.00}", File.ReadAllLines(list))
 
                  Raise(window.lb, "OnKeyDown", New KeyEventArgs(Keys.Control Or Keys.F))
                  Assert.True(window.txtSearch.Visible)
@@ -162,10 +164,10 @@ Public Class JunkScannerTests
                  Assert.Equal(Color.White, Row(window, ".DS_Store").BackColor)
 
                  Raise(window.lb, "OnColumnClick", New ColumnClickEventArgs(1))
-                 Assert.EndsWith("x.dmp", window.lb.Items(window.lb.Items.Count - 1).Text)
+                 Assert.EndsWith("big.dmp", window.lb.Items(window.lb.Items.Count - 1).Text)
 
                  ScanFolder(window, folder)
-                 Assert.Equal({".DS_Store", "__MACOSX", "x.dmp"}, Listed(window).Keys.OrderBy(Function(name) name, StringComparer.Ordinal))
+                 Assert.Equal({".DS_Store", "__MACOSX", "big.dmp", "x.dmp"}, Listed(window).Keys.OrderBy(Function(name) name, StringComparer.Ordinal))
              End Sub)
     End Sub
 

@@ -124,6 +124,8 @@ Public Class ModuleTests
         Registry.CurrentUser.CreateSubKey(RunKey).SetValue("uTorrent", """C:\uTorrent\uTorrent.exe"" /minimized")
         Registry.CurrentUser.CreateSubKey(RunKey & "Once").SetValue("MyApp", "C:\MyApp\myapp.exe")
         Dim log As String = Path.Combine(NewFolder(), "startups.log")
+        Dim link As String = Path.Combine(Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "/Microsoft/Windows/Start Menu/Programs/Startup").FullName, "Dropbox.lnk")
+        File.WriteAllText(link, "x")
         Try
             OnUi(Sub()
                      Dim window As System_Ninja.UI = NewWindow()
@@ -133,6 +135,7 @@ Public Class ModuleTests
                      Dim rows As Dictionary(Of String, ListViewItem) = startup.lbStartup.Items.Cast(Of ListViewItem)().ToDictionary(Function(row) row.Text)
                      Assert.Equal({"HKCU:Run", "C:\uTorrent\uTorrent.exe"" /minimized"}, {rows("uTorrent").SubItems(1).Text, rows("uTorrent").SubItems(2).Text})
                      Assert.Equal({"HKCU:RunOnce", "C:\MyApp\myapp.exe"}, {rows("MyApp").SubItems(1).Text, rows("MyApp").SubItems(2).Text})
+                     Assert.Equal(New System.Ninja.Utilities.Startup().GetDetails("Dropbox.lnk"), rows("Dropbox.lnk").Tag)
 
                      rows("uTorrent").Selected = True
                      startup.ShowDetailsToolStripMenuItem.PerformClick()
@@ -157,6 +160,7 @@ Public Class ModuleTests
         Finally
             Registry.CurrentUser.OpenSubKey(RunKey, True).DeleteValue("uTorrent", False)
             Registry.CurrentUser.OpenSubKey(RunKey, True).DeleteValue("Steam", False)
+            File.Delete(link)
         End Try
     End Sub
 

@@ -100,6 +100,10 @@ Public Class OptionsTests
 
                  ScanDrives(window)
                  Assert.Equal({"b.bin", "page", "whole", "x.log", "y.log"}, JunkScannerTests.Listed(window).Keys.OrderBy(Function(name) name))
+                 window.lb.Items.Cast(Of ListViewItem)().First(Function(item) item.SubItems(2).Text = "Included Folder").Selected = True
+                 window.btnDelete.PerformClick()
+                 WaitFor(Function() window.lb.Enabled And Not window.DeleteWorker.IsBusy)
+                 Assert.False(Directory.Exists(junk & "/whole"))
 
                  Open(window, window.tabInclusions)
                  window.btnClearInclusions.PerformClick()
@@ -111,10 +115,11 @@ Public Class OptionsTests
     <Fact>
     Public Sub ALanguageRelabelsTheWindowWarnsOfFolderConfigAndGoingBackAsksForARestart()
         OnUi(Sub()
-                 Dim window As System_Ninja.UI = NewWindow(Sub(folder)
-                                                               Directory.CreateDirectory(folder & "/localizations")
-                                                               File.WriteAllLines(folder & "/localizations/lang.German.locale", {"Junk Scanner|Müllscanner", "Options|Optionen"})
-                                                           End Sub)
+                 Dim german As Action(Of String) = Sub(folder)
+                                                       Directory.CreateDirectory(folder & "/localizations")
+                                                       File.WriteAllLines(folder & "/localizations/lang.German.locale", {"Junk Scanner|Müllscanner", "Options|Optionen"})
+                                                   End Sub
+                 Dim window As System_Ninja.UI = NewWindow(german)
                  Open(window, window.tabSettings)
                  Assert.Contains("German", window.cboLanguage.Items.Cast(Of String)())
                  window.cboLanguage.SelectedItem = "German"
@@ -122,6 +127,13 @@ Public Class OptionsTests
                  window.btnSaveLang.PerformClick()
                  Assert.Equal("Müllscanner", window.tabCleaner.Text)
                  Assert.Equal("Optionen", window.tabOptions.Text)
+
+                 ' Started again, the program reads the saved language.
+                 window = NewWindow(Sub(folder)
+                                        german(folder)
+                                        System_Ninja.My.Settings.Reload()
+                                    End Sub)
+                 Assert.Equal("Müllscanner", window.tabCleaner.Text)
 
                  Dim shown As New List(Of String)
                  AnswerMessageBox("Cancel", shown)
@@ -134,6 +146,8 @@ Public Class OptionsTests
                  AnswerMessageBox("OK", shown)
                  Assert.Throws(Of NotSupportedException)(Sub() window.btnSaveLang.PerformClick())
                  Assert.Equal("Your changes will take effect when System Ninja is restarted.", shown.Last())
+                 System_Ninja.My.Settings.Reload()
+                 Assert.Equal("English", System_Ninja.My.Settings.language)
              End Sub)
     End Sub
 

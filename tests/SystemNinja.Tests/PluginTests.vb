@@ -44,10 +44,11 @@ Public Class PluginTests
         OnUi(Sub()
                  Dim renamer As FileRenamer.FileRenamer = DirectCast(OpenPlugin(NewPluginWindow(), "FileRenamer"), FileRenamer.FileRenamer)
                  AddRule(renamer, "a", "b")
+                 AddRule(renamer, "txt", "text")
                  renamer.txtPath.Text = folder
-                 Assert.Equal({"2 files were renamed."}, Answering("", AddressOf renamer.btnScan.PerformClick))
+                 Assert.Equal({"3 files were renamed."}, Answering("", AddressOf renamer.btnScan.PerformClick))
              End Sub)
-        Assert.Equal({folder & "/b_b.txt", folder & "/sub/b.log"}, Directory.GetFiles(folder, "*", SearchOption.AllDirectories).OrderBy(Function(file) file.Length))
+        Assert.Equal({folder & "/b_b.text", folder & "/sub/b.log"}, Directory.GetFiles(folder, "*", SearchOption.AllDirectories).OrderBy(Function(file) file.Length))
     End Sub
 
     <Fact>
@@ -75,6 +76,7 @@ Public Class PluginTests
                  Dim renamer As FileRenamer.FileRenamer = DirectCast(OpenPlugin(window, "FileRenamer"), FileRenamer.FileRenamer)
                  AddRule(renamer, "e", "f")
                  AddRule(renamer, "g", "h")
+                 Assert.Equal(255, DirectCast(window.picClosePlugin.Image, Drawing.Bitmap).GetPixel(12, 12).A)
                  Click(window.picClosePlugin)
                  Assert.Equal(0, window.lvTools.Controls.Count)
                  renamer = DirectCast(OpenPlugin(window, "FileRenamer"), FileRenamer.FileRenamer)

@@ -61,6 +61,7 @@ Public Module UiThread
         System_Ninja.routines_premium.BackgroundImage = Nothing
         System_Ninja.routines_UI_extensions.plugin_settings.Clear()
         System_Ninja.routines_language.language = ""
+        System_Ninja.My.Settings.language = ""
         If prepare IsNot Nothing Then prepare(folder)
         System_Ninja.My.MyProject.Forms.UI = Nothing
         Dim window As System_Ninja.UI = System_Ninja.My.MyProject.Forms.UI
