@@ -98,7 +98,7 @@ Public Class JunkScannerTests
         Return window.lb.Items.Cast(Of ListViewItem)().First(Function(item) item.Text.TrimEnd("\"c).EndsWith(name))
     End Function
 
-    Private Shared Sub Delete(ByVal window As System_Ninja.UI)
+    Friend Shared Sub Delete(ByVal window As System_Ninja.UI)
         window.btnDelete.PerformClick()
         WaitFor(Function() window.lb.Enabled And Not window.DeleteWorker.IsBusy)
     End Sub

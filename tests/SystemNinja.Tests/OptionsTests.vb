@@ -101,8 +101,7 @@ Public Class OptionsTests
                  ScanDrives(window)
                  Assert.Equal({"b.bin", "page", "whole", "x.log", "y.log"}, JunkScannerTests.Listed(window).Keys.OrderBy(Function(name) name))
                  window.lb.Items.Cast(Of ListViewItem)().First(Function(item) item.SubItems(2).Text = "Included Folder").Selected = True
-                 window.btnDelete.PerformClick()
-                 WaitFor(Function() window.lb.Enabled And Not window.DeleteWorker.IsBusy)
+                 JunkScannerTests.Delete(window)
                  Assert.False(Directory.Exists(junk & "/whole"))
 
                  Open(window, window.tabInclusions)

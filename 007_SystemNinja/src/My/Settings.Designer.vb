@@ -3,9 +3,7 @@ Option Explicit On
 
 Namespace My
 
-    ''' <summary>
-    ''' The user settings of Settings.settings: the language chosen in Options › Settings.
-    ''' </summary>
+    'The user settings of Settings.settings: the language chosen in Options › Settings.
     <Global.System.Runtime.CompilerServices.CompilerGeneratedAttribute()>
     Partial Friend NotInheritable Class MySettings
         Inherits Global.System.Configuration.ApplicationSettingsBase
