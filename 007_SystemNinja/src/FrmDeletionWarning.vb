@@ -1,8 +1,9 @@
 Public Class frmDeletionWarning
     ''' <summary>
-    ''' Starts True, so closing the window without either button still means continue.
+    ''' Set back to False each time the window opens, so closing it without either button means
+    ''' cancel.
     ''' </summary>
-    Friend continue_removal As Boolean = True
+    Friend continue_removal As Boolean = False
 
     Private Sub btnRemove_Click(sender As Object, e As EventArgs) Handles btnRemove.Click
         If boxDontShowAgain.Checked Then routines_UI_extensions.show_delete_file_confirmation = False
@@ -16,6 +17,7 @@ Public Class frmDeletionWarning
     End Sub
 
     Private Sub frmDeletionWarning_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Me.continue_removal = False
         ' Continue Removal gets focus, so Enter confirms.
         Me.btnRemove.Select()
     End Sub

@@ -31,10 +31,15 @@ Public ReadOnly Property ItemData As String
 End Property
 
 ''' <summary>
-''' Computed from the item name on every read, not stored.
+''' Computed from the item name on every read, not stored. A scheduled task is listed without its
+''' folder, so it is first looked up by its full path ("at1.job" as "C:\Windows\Tasks\at1.job").
 ''' </summary>
 Public ReadOnly Property ItemDetails As String
     Get
+        If run_type = get_string("Scheduled Task", "") Then
+            Dim task_details As String = GetDetails(If(item_name.EndsWith(".job"), "C:\Windows\Tasks\", "C:\Windows\System32\Tasks\") & item_name)
+            If task_details <> get_string("Unknown Item.", "") Then Return task_details
+        End If
         Return GetDetails(item_name)
     End Get
 End Property

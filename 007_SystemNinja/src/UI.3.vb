@@ -246,14 +246,17 @@ Partial Public Class UI
 
     Private Sub DeleteWorker_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles DeleteWorker.RunWorkerCompleted
 
-        ' With a selection only the selected rows leave the list, otherwise the whole list is
-        ' cleared. This mirrors the choice made in btnDelete_Click.
+        ' With a selection only the selected rows leave the list, otherwise every row does. This
+        ' mirrors the choice made in btnDelete_Click. A row whose file or folder is still on disk
+        ' (locked, or skipped while its browser runs) stays listed.
         If lb.SelectedItems.Count > 0 Then
             For Each itm As ListViewItem In lb.SelectedItems
-                itm.Remove()
+                If Not FileOrPathExists(itm.Text) Then itm.Remove()
             Next
         Else
-            lb.Items.Clear() 'delete everything
+            For Each itm As ListViewItem In get_listview_items(lb, False) 'delete everything
+                If Not FileOrPathExists(itm.Text) Then itm.Remove()
+            Next
         End If
 
         If lb.Items.Count = 0 Then

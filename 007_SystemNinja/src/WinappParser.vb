@@ -37,7 +37,8 @@ Public Class WinappParser
 
 
     Private Function entry_detect_condition_met(ByVal entry As String, Optional ByVal currently_scanning As Boolean = True) As Boolean
-        Dim _return As Boolean = False
+        ' Each failed test returns False at once, so an entry that passes them all is accepted.
+        Dim _return As Boolean = True
         ' Split pieces can keep line-break characters, so each one is trimmed before it is
         ' compared.
         For Each line In entry.Split(Environment.NewLine)

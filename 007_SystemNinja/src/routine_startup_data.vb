@@ -314,7 +314,7 @@ Module routine_startup_data
         ' folder.
         Try
             'Read and parse windows 7 startup (current user's dir)
-            Dim user_start_dir As String = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\Microsoft\Windows\Start Menu\Programs\Start-up"
+            Dim user_start_dir As String = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\Microsoft\Windows\Start Menu\Programs\Startup"
 
             If Directory.Exists(user_start_dir) Then
                 For Each foundFile As String In My.Computer.FileSystem.GetFiles(user_start_dir, Microsoft.VisualBasic.FileIO.SearchOption.SearchTopLevelOnly)
@@ -324,7 +324,7 @@ Module routine_startup_data
                         ' Removing the folder prefix leaves only the file name, such as
                         ' "Dropbox.lnk", which is the form the EndsWith checks in GetDetails
                         ' expect.
-                        add_item(foundFile.Replace(user_start_dir & "\", ""), get_string("User Startup", ""), get_string("Data not available", ""))
+                        add_item(Path.GetFileName(foundFile), get_string("User Startup", ""), get_string("Data not available", ""))
                     End If
                 Next
             End If
@@ -334,7 +334,7 @@ Module routine_startup_data
 
                 For Each foundFile As String In My.Computer.FileSystem.GetFiles(machine_start_dir, Microsoft.VisualBasic.FileIO.SearchOption.SearchTopLevelOnly)
                     If Not foundFile.EndsWith("desktop.ini") Then
-                        add_item(foundFile.Replace(machine_start_dir & "\", ""), get_string("Common Startup", ""), get_string("Data not available", ""))
+                        add_item(Path.GetFileName(foundFile), get_string("Common Startup", ""), get_string("Data not available", ""))
                     End If
                 Next
 

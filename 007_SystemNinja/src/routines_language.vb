@@ -39,6 +39,7 @@ Module routines_language
                         current_language_array.Add(line_of_text)
                     End If
                 End While
+                file_reader.Close()
             End If
 
             TranslateForms(UI, My.Forms.frmBrowserRunning, My.Forms.frmDeletionWarning, My.Forms.frmDriveSelector, My.Forms.frmIgnoreScripts, My.Forms.frmIncludeFolder, My.Forms.frmUpdateAvailable)
@@ -159,10 +160,10 @@ Module routines_language
         If current_thread_language = "en-CA" Then language_name = "English (UK)"
         If current_thread_language = "pt-BR" Then language_name = "Brazilian"
         If current_thread_language = "ca-ES" Then language_name = "Catalan"
-        If current_thread_language = "zh-CHS" Then language_name = "Chinese (Simplified)"
+        If current_thread_language = "zh-CN" Then language_name = "Chinese (Simplified)"
         If current_thread_language = "cs-CZ" Then language_name = "Czech"
         If current_thread_language.StartsWith("nl-") Then language_name = "Dutch"
-        If current_thread_language = "et" Then language_name = "Estonian"
+        If current_thread_language = "et-EE" Then language_name = "Estonian"
         If current_thread_language = "fi-FI" Then language_name = "Finnish"
         If current_thread_language.StartsWith("fr-") Then language_name = "French"
         If current_thread_language.StartsWith("de-") Then language_name = "German"

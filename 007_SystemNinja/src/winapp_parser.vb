@@ -177,8 +177,8 @@ Module winapp_parser
             If IO.Directory.Exists(wildcard_section) Then
                 Dim subfolders() As String = IO.Directory.GetDirectories(wildcard_section)
                 For Each sub_folder As String In subfolders
-                    main_folder = main_folder.Replace(wildcard_section & "*", sub_folder)
-                    list_of_dirs.Add(main_folder)
+                    Dim subbed_folder As String = main_folder.Replace(wildcard_section & "*", sub_folder)
+                    list_of_dirs.Add(subbed_folder)
                 Next
             End If
         Else
@@ -188,8 +188,8 @@ Module winapp_parser
         For Each subbed_main_folder As String In list_of_dirs
             If IO.Directory.Exists(subbed_main_folder) Then
                 Dim commands As New List(Of String)
-                ' The patterns are the line with the folder and its "|" removed.
-                For Each item In Split(line.Replace(subbed_main_folder & "|", ""), ";")
+                ' The patterns are the line with the folder, as written, and its "|" removed.
+                For Each item In Split(line.Replace(main_folder & "|", ""), ";")
                     commands.Add(item)
                 Next
                 If recurse Then

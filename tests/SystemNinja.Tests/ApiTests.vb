@@ -96,6 +96,12 @@ Public Class ApiTests
                      run.SetValue("Adobe ARM", """/opt/adobe/arm.exe""")
                      run.SetValue("NinjaTestApp", "/opt/myapp")
                  End Using
+                 Dim link As String = Path.Combine(Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "/Microsoft/Windows/Start Menu/Programs/Startup").FullName, "EvernoteTray.lnk")
+                 File.WriteAllText(link, "")
+                 Dim evernote As System_Ninja.StartupItem = API.GetStartupItems().Single(Function(item) item.ItemName = "EvernoteTray.lnk")
+                 File.Delete(link)
+                 Assert.Equal("Automatically starts Evernote software.", evernote.ItemDetails)
+                 Assert.Equal("This file is often associated with a trojan and should be removed", New System_Ninja.StartupItem("at1.job", "Scheduled Task", "").ItemDetails)
                  Dim rows As List(Of ListViewItem) = API.GetStartupItemsAsListViewItems()
                  Dim adobe As ListViewItem = rows.Single(Function(row) row.Text = "Adobe ARM")
                  Assert.Equal({"Adobe ARM", "HKCU:Run", "/opt/adobe/arm.exe"}, adobe.SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(cell) cell.Text))

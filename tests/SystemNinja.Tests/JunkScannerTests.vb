@@ -63,13 +63,29 @@ Public Class JunkScannerTests
                  File.WriteAllText(Path.Combine(drive, "logs/app.log"), "x")
                  File.WriteAllText(Path.Combine(drive, "logs/keep.txt"), "x")
                  File.WriteAllText(Path.Combine(drive, "logs/old.bak"), "x")
-                 File.WriteAllLines(System_Ninja.routines_UI_extensions.ApplicationDirectory & "/scripts/winapp2.rules", {"[Test App *]", "Detect=" & drive, "FileKey1=" & drive & "/logs|*.log", "", "[Missing App *]", "Detect=" & drive & "/nothing", "FileKey1=" & drive & "/logs|*.txt", ""})
+                 For Each name As String In {"p1/cache/one.log", "p2/cache/two.log", "chrome/c.cache"}
+                     Directory.CreateDirectory(Path.GetDirectoryName(Path.Combine(drive, name)))
+                     File.WriteAllText(Path.Combine(drive, name), "x")
+                 Next
+                 File.WriteAllLines(System_Ninja.routines_UI_extensions.ApplicationDirectory & "/scripts/winapp2.rules", {"[Test App *]", "Detect=" & drive, "FileKey1=" & drive & "/logs|*.log", "", "[Missing App *]", "Detect=" & drive & "/nothing", "FileKey1=" & drive & "/logs|*.txt", "",
+                                   "[Profiles *]", "Detect=" & drive, "FileKey1=" & drive & "/*/cache|*.log", "", "[Chrome Cache *]", "Detect=" & drive, "FileKey1=" & drive & "/chrome|*.cache", ""})
                  File.WriteAllLines(System_Ninja.routines_UI_extensions.ScriptsDir & "/backup.ninjascript", {"#ScriptName:Backups", "FileKey1=" & drive & "/logs|*.bak"})
                  window.lbInclude.Items.Add("[MOUNT]" & drive)
                  window.cboDriveMode.Text = "Only scan the system drive"
                  window.btnScan.PerformClick()
                  WaitFor(Function() window.btnScan.Text = "Scan For Junk" And Not window.AnalysisWorker.IsBusy)
-                 Assert.Equal(New Dictionary(Of String, String) From {{"page.cache", "Opera Cache"}, {"app.log", "Test App "}, {"old.bak", "Backups"}}, Listed(window))
+                 Assert.Equal(New Dictionary(Of String, String) From {{"page.cache", "Opera Cache"}, {"app.log", "Test App "}, {"one.log", "Profiles "}, {"two.log", "Profiles "}, {"c.cache", "Chrome Cache "}, {"old.bak", "Backups"}}, Listed(window))
+
+                 ' The files of a running browser are kept, and so are their rows.
+                 Dim chrome As String = Path.Combine(NewFolder(), "chrome")
+                 File.Copy("/bin/sleep", chrome)
+                 Using browser As Process = Process.Start(New ProcessStartInfo(chrome, "600") With {.UseShellExecute = False})
+                     WhenDialogOpens(Sub(dialog) DirectCast(dialog, System_Ninja.frmDeletionWarning).btnRemove.PerformClick())
+                     Delete(window)
+                     browser.Kill()
+                 End Using
+                 Assert.Equal(New Dictionary(Of String, String) From {{"c.cache", "Chrome Cache "}}, Listed(window))
+                 Assert.False(File.Exists(Path.Combine(drive, "p2/cache/two.log")))
              End Sub)
     End Sub
 
@@ -116,9 +132,11 @@ Public Class JunkScannerTests
                  Assert.Equal(5, window.lb.Items.Count)
                  Assert.Equal("Delete Everything", window.btnDelete.Text)
 
-                 WhenDialogOpens(Sub(dialog) DirectCast(dialog, System_Ninja.frmDeletionWarning).boxCancel.PerformClick())
-                 Delete(window)
-                 Assert.True(File.Exists(folder & "/x.dmp"))
+                 For Each answer As Action(Of Form) In {Sub(dialog) dialog.Close(), Sub(dialog) DirectCast(dialog, System_Ninja.frmDeletionWarning).boxCancel.PerformClick()}
+                     WhenDialogOpens(answer)
+                     Delete(window)
+                     Assert.True(File.Exists(folder & "/x.dmp"))
+                 Next
                  Assert.Equal(5, window.lb.Items.Count)
 
                  Row(window, "x.dmp").Selected = True

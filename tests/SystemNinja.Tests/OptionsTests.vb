@@ -147,6 +147,17 @@ Public Class OptionsTests
                  Assert.Equal("Your changes will take effect when System Ninja is restarted.", shown.Last())
                  System_Ninja.My.Settings.Reload()
                  Assert.Equal("English", System_Ninja.My.Settings.language)
+
+                 ' With none saved, the language is the system's, whose culture names a region.
+                 Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+                 Try
+                     Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("zh-CN")
+                     Assert.Equal("Chinese (Simplified)", System_Ninja.routines_language.get_system_language())
+                     Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("et-EE")
+                     Assert.Equal("Estonian", System_Ninja.routines_language.get_system_language())
+                 Finally
+                     Threading.Thread.CurrentThread.CurrentCulture = culture
+                 End Try
              End Sub)
     End Sub
 
