@@ -220,7 +220,7 @@ Function GetDetails(ByVal request As String) As String
         Return "某些DVD软件自动播放检测 - 不需要。"
     End If
 
-    If request = "cftmon.exe" Then
+    If request = "ctfmon.exe" Then
         Return "其他语言的Office XP输入驱动程序 - 通常不需要可以被删除。"
     End If
 

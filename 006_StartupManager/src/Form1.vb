@@ -48,7 +48,7 @@ Public Class Form1
                 ' Only files with no extension count as tasks here. Entries that GetDetails
                 ' reports as unknown are left out.
                 If System.IO.Path.GetExtension(foundFile) = "" Then
-                    If Not recog.GetDetails(foundFile) = translate_string("Unknown Item.") Then
+                    If Not recog.GetDetails(foundFile) = "未知的项目。" Then
                         ' Strips the 26-character prefix "C:\Windows\System32\Tasks\", so
                         ' "C:\Windows\System32\Tasks\Foo" becomes "Foo".
                         str(0) = foundFile.Remove(0, 26)
@@ -72,6 +72,8 @@ Public Class Form1
                     str(1) = translate_string("User Startup")
                     If foundFile.EndsWith(".lnk") Then
                         str(2) = translate_string("Data not available")
+                    Else
+                        str(2) = foundFile
                     End If
                     itm = New ListViewItem(str)
                     ' Passes the bare file name, whereas task entries pass the full path.
@@ -97,7 +99,7 @@ Public Class Form1
         End If
         'Begin HKLM Rundata
         On Error Resume Next
-        regkey = Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True)
+        regkey = Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run")
         Dim keys = regkey.GetValueNames()
         For i = 0 To UBound(regkey.GetValueNames())
             ' Trim removes only leading and trailing quote marks. For example, "C:\a.exe" becomes
@@ -105,7 +107,7 @@ Public Class Form1
             add_item(regkey.GetValueNames()(i), "HKLM:Run", regkey.GetValue(regkey.GetValueNames()(i)).ToString.Trim(""""c))
         Next
         'Begin Wow64 HKLM Rundata
-        regkey = Registry.LocalMachine.OpenSubKey("Software\WOW6432Node\Microsoft\Windows\CurrentVersion\Run", True)
+        regkey = Registry.LocalMachine.OpenSubKey("Software\WOW6432Node\Microsoft\Windows\CurrentVersion\Run")
         keys = regkey.GetValueNames()
         For i = 0 To UBound(regkey.GetValueNames())
             add_item(regkey.GetValueNames()(i), "HKLM:Run", regkey.GetValue(regkey.GetValueNames()(i)).ToString.Trim(""""c))
@@ -126,14 +128,14 @@ Public Class Form1
         Next
         'Begin HKLM RunOnce
         On Error Resume Next
-        regkey = Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\RunOnce", True)
+        regkey = Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\RunOnce")
         keys = regkey.GetValueNames()
         For i = 0 To UBound(regkey.GetValueNames())
             add_item(regkey.GetValueNames()(i), "HKLM:RunOnce", regkey.GetValue(regkey.GetValueNames()(i)).ToString.Trim(""""c))
         Next
         'Begin Wow64 HKLM RunOnce
         On Error Resume Next
-        regkey = Registry.LocalMachine.OpenSubKey("Software\WOW6432Node\Microsoft\Windows\CurrentVersion\RunOnce", True)
+        regkey = Registry.LocalMachine.OpenSubKey("Software\WOW6432Node\Microsoft\Windows\CurrentVersion\RunOnce")
         keys = regkey.GetValueNames()
         For i = 0 To UBound(regkey.GetValueNames())
             add_item(regkey.GetValueNames()(i), "HKLM:RunOnce", regkey.GetValue(regkey.GetValueNames()(i)).ToString.Trim(""""c))
