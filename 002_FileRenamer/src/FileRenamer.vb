@@ -2,6 +2,7 @@ Imports System_Ninja
 
 Public Class FileRenamer
     Dim files_renamed As Integer
+    Dim files_failed As Integer
     Private Sub Form1_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         If (lbStrings.Items.Count > 0) Then
             For Each item As ListViewItem In lbStrings.Items
@@ -55,14 +56,18 @@ Public Class FileRenamer
                 MessageBox.Show(get_string("Please create a replacement rule."))
             Else
                 files_renamed = 0
+                files_failed = 0
                 ScanFiles(txtPath.Text, "*.*")
                 MessageBox.Show(files_renamed & " " & get_string("files were renamed."))
+                If (files_failed > 0) Then
+                    MessageBox.Show(files_failed & " " & get_string("files could not be renamed."))
+                End If
             End If
         End If
     End Sub
     ''' <summary>
-    ''' Subfolders are handled before this folder's files. Any exception ends the scan of this
-    ''' folder without a message, and the parent folder carries on.
+    ''' Subfolders are handled before this folder's files. A rename that fails is counted and the
+    ''' scan goes on; a folder that cannot be listed is skipped, and the parent folder carries on.
     ''' </summary>
     Private Sub ScanFiles(rootFolder As String, fileExtension As String)
         Dim subdirectories As String() = Nothing
@@ -74,12 +79,20 @@ Public Class FileRenamer
             Dim files As String() = IO.Directory.GetFiles(rootFolder, fileExtension)
             For Each file As String In files
                 For Each item As ListViewItem In lbStrings.Items
-                    If (IO.Path.GetFileName(file).Contains(item.SubItems(0).Text) = True) Then
+                    ' An empty original would match every name, and Replace cannot replace it.
+                    If (item.SubItems(0).Text <> "" And IO.Path.GetFileName(file).Contains(item.SubItems(0).Text) = True) Then
                         ' Every occurrence in the name is replaced, the extension included. For
                         ' example, rule "a" → "b" turns "a_a.txt" into "b_b.txt".
                         Dim newFileName As String = IO.Path.GetFileName(file).Replace(item.SubItems(0).Text, item.SubItems(1).Text)
                         ' RenameFile takes a bare name, so the file stays in its folder.
-                        My.Computer.FileSystem.RenameFile(file, newFileName)
+                        Try
+                            My.Computer.FileSystem.RenameFile(file, newFileName)
+                        Catch ex As Exception
+                            ' For example, a file of the new name already exists. The next rule
+                            ' works on the file as it is.
+                            files_failed += 1
+                            Continue For
+                        End Try
                         ' The next rule works on the renamed file.
                         file = IO.Path.Combine(IO.Path.GetDirectoryName(file), newFileName)
                         files_renamed += 1

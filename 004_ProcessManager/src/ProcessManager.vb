@@ -41,14 +41,20 @@ Public Class ProcessManager
         For Each itm As ListViewItem In lvProcess.Items
             Dim procid As Integer = itm.SubItems.Item(2).Text.ToString
             If itm.Selected = True Then
-                Process.GetProcessById(procid).Kill()
-                ' Clearing both the ID list and the rows makes the refresh loop rebuild the whole
-                ' list on its next pass.
-                running_id.Clear()
-                lvProcess.Items.Clear()
+                Try
+                    Process.GetProcessById(procid).Kill()
+                Catch ex As Exception
+                    MessageBoxEx.Show(translate_string("Could not kill process:") & " " & itm.Tag & ".exe - " & ex.Message)
+                End Try
             End If
 
         Next
+        If lvProcess.SelectedItems.Count > 0 Then
+            ' Cleared once every selected row is handled. Clearing both the ID list and the rows
+            ' makes the refresh loop rebuild the whole list on its next pass.
+            running_id.Clear()
+            lvProcess.Items.Clear()
+        End If
     End Sub
 
     Private Sub lvProcess_ColumnClick(sender As Object, e As ColumnClickEventArgs) Handles lvProcess.ColumnClick
@@ -67,6 +73,11 @@ Public Class ProcessManager
         Dim image_index As Integer = 0
 
         Do Until stoprun = True
+            ' The end-process handlers clear every row, so their images are dropped too.
+            If lvProcess.Items.Count = 0 Then
+                ImageList1.Images.Clear()
+                image_index = 0
+            End If
 
             Dim experimentalwat As Process() = Process.GetProcesses()
             For Each procss As Process In experimentalwat
@@ -133,7 +144,7 @@ Public Class ProcessManager
 
                     If proc.Responding = False Then
                         Dim itempath As String = lvitem.SubItems.Item(1).Text
-                        If Not ((itempath.Contains("\WindowsApps\") Or itempath.Contains("\SystemApps\") Or itempath.Contains("\SystemSettings.exe"))) Then
+                        If Not ((itempath.Contains("\WindowsApps\") Or itempath.Contains("\SystemApps\") Or itempath.Contains("\SystemSettings.exe") Or itempath.Contains("\wwahost.exe"))) Then
                             lvitem.BackColor = Color.Red
                         End If
                     Else
@@ -262,8 +273,13 @@ Public Class ProcessManager
             If itm.Selected = True Then
                 ' CloseMainWindow asks the program to close. Close only releases this process
                 ' handle and does not end the process.
-                Process.GetProcessById(procid).CloseMainWindow()
-                Process.GetProcessById(procid).Close()
+                Try
+                    Process.GetProcessById(procid).CloseMainWindow()
+                    Process.GetProcessById(procid).Close()
+                Catch ex As Exception
+                    ' The process has already ended.
+                    write_error(ex)
+                End Try
                 running_id.Clear()
                 lvProcess.Items.Clear()
             End If

@@ -12,29 +12,37 @@ Public Class FileAnalyzr
         dialog.Filter = "All Files| *.*"
         If dialog.ShowDialog() = DialogResult.OK Then
 
-            txtPath.Text = dialog.FileName
-            path = txtPath.Text
-            txtMD5.Text = GetMD5(path).ToString()
-            txtShA1.Text = GetSHA1(path).ToString()
-            txtSHA256.Text = GetSHA256(path).ToString()
-            txtCRC32.Text = GetCRC32(path).ToString()
-            txtSize.Text = GetSize(path)
-            txtSizeKB.Text = GetSizeKB(path)
-            ' Only the first matching attribute is shown, with Hidden taking precedence over Read
-            ' Only.
-            If (File.GetAttributes(path) And FileAttributes.Hidden) = FileAttributes.Hidden Then
-                txtAttribute.Text = "Hidden"
-            ElseIf (File.GetAttributes(path) And FileAttributes.ReadOnly) = FileAttributes.ReadOnly Then
-                txtAttribute.Text = "Read Only"
-            ElseIf (File.GetAttributes(path) And FileAttributes.Normal) = FileAttributes.Normal Then
-                txtAttribute.Text = "Normal"
-            End If
-            Dim last_access_date As Date = IO.File.GetLastAccessTime(path)
-            txtAccess.Text = last_access_date
-            Dim date_created As Date = IO.File.GetCreationTime(path)
-            txtCreate.Text = date_created
-            Dim last_written_to As Date = IO.File.GetLastWriteTime(path)
-            txtWritten.Text = last_written_to
+            Try
+                txtPath.Text = dialog.FileName
+                path = txtPath.Text
+                txtMD5.Text = GetMD5(path).ToString()
+                txtShA1.Text = GetSHA1(path).ToString()
+                txtSHA256.Text = GetSHA256(path).ToString()
+                txtCRC32.Text = GetCRC32(path).ToString()
+                txtSize.Text = GetSize(path)
+                txtSizeKB.Text = GetSizeKB(path)
+                ' Only the first matching attribute is shown, with Hidden taking precedence over
+                ' Read Only. A file with none of the three shows its attributes by name.
+                If (File.GetAttributes(path) And FileAttributes.Hidden) = FileAttributes.Hidden Then
+                    txtAttribute.Text = "Hidden"
+                ElseIf (File.GetAttributes(path) And FileAttributes.ReadOnly) = FileAttributes.ReadOnly Then
+                    txtAttribute.Text = "Read Only"
+                ElseIf (File.GetAttributes(path) And FileAttributes.Normal) = FileAttributes.Normal Then
+                    txtAttribute.Text = "Normal"
+                Else
+                    ' For example, Archive, which Windows sets on most ordinary files.
+                    txtAttribute.Text = File.GetAttributes(path).ToString()
+                End If
+                Dim last_access_date As Date = IO.File.GetLastAccessTime(path)
+                txtAccess.Text = last_access_date
+                Dim date_created As Date = IO.File.GetCreationTime(path)
+                txtCreate.Text = date_created
+                Dim last_written_to As Date = IO.File.GetLastWriteTime(path)
+                txtWritten.Text = last_written_to
+            Catch ex As Exception
+                ' For example, the file is locked by another process or cannot be read.
+                MsgBox(ex.Message, MsgBoxStyle.Critical)
+            End Try
 
         End If
 
@@ -61,7 +69,7 @@ Public Class FileAnalyzr
 
     End Function
     Public Function GetCRC32(ByVal sFileName As String) As String
-        Dim FS As FileStream
+        Dim FS As FileStream = Nothing
         Dim iCRC As Integer
         Dim FCRC(0 To 256) As Integer
         Dim I As Integer, J As Integer, iLookup As Integer
@@ -114,6 +122,7 @@ Public Class FileAnalyzr
             Return Hex(Not (iCRC))
         Catch ex As Exception
             ' Any failure, such as an unreadable file, yields an empty string.
+            If FS IsNot Nothing Then FS.Close()
             Return ""
         End Try
     End Function
@@ -148,12 +157,17 @@ Public Class FileAnalyzr
         End If
 
         Dim fs As FileStream = System.IO.File.OpenRead(file_name)
-        fs.Position = 0
+        Dim result
+        Try
+            fs.Position = 0
 
-        Dim hash As Byte() = hash_function.ComputeHash(fs)
-        Dim result = PrintByteArray(hash)
-
-        fs.Close()
+            Dim hash As Byte() = hash_function.ComputeHash(fs)
+            result = PrintByteArray(hash)
+        Finally
+            ' Released even when reading the file fails.
+            fs.Close()
+            hash_function.Clear()
+        End Try
 
         Return result
 

@@ -120,6 +120,36 @@ Public Class ModuleTests
     End Sub
 
     <Fact>
+    Public Sub EndProcessEndsEverySelectedRowAndPassesOverOneThatHasEnded()
+        Dim first As Process = StartSleeper(), second As Process = StartSleeper(), third As Process = StartSleeper(), fourth As Process = StartSleeper()
+        Dim manager As ProcessManager.ProcessManager = OpenProcessManager()
+        Try
+            WaitOnUi(Function() {first, second, third, fourth}.All(Function(started) RowOf(manager, started) IsNot Nothing))
+            Dim messages As List(Of String) = Answering("", Sub()
+                                                                 third.Kill()
+                                                                 third.WaitForExit()
+                                                                 For Each started As Process In {first, second, third}
+                                                                     RowOf(manager, started).Selected = True
+                                                                 Next
+                                                                 manager.btnEndProcess.PerformClick()
+                                                             End Sub)
+            Assert.StartsWith("Could not kill process: " & name & ".exe - ", Assert.Single(messages))
+            Assert.True(first.WaitForExit(10000) And second.WaitForExit(10000))
+
+            ' The menu's End Process on a row whose process has just ended.
+            WaitOnUi(Function() RowOf(manager, fourth) IsNot Nothing)
+            OnUi(Sub()
+                     fourth.Kill()
+                     fourth.WaitForExit()
+                     RowOf(manager, fourth).Selected = True
+                     manager.EndProcessToolStripMenuItem.PerformClick()
+                 End Sub)
+        Finally
+            OnUi(AddressOf manager.Close)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub StartupManagerListsRunValuesShowsDetailsRemovesRefreshesAndSavesTheList()
         Registry.CurrentUser.CreateSubKey(RunKey).SetValue("uTorrent", """C:\uTorrent\uTorrent.exe"" /minimized")
         Registry.CurrentUser.CreateSubKey(RunKey & "Once").SetValue("MyApp", "C:\MyApp\myapp.exe")

@@ -52,6 +52,21 @@ Public Class PluginTests
     End Sub
 
     <Fact>
+    Public Sub FileRenamerCountsARenameThatFailsAndRenamesTheRestOfTheFolder()
+        Dim folder As String = NewFolder()
+        For Each name As String In {"a.txt", "b.txt", "xa.txt", "ya.txt"}
+            File.WriteAllText(Path.Combine(folder, name), "")
+        Next
+        OnUi(Sub()
+                 Dim renamer As FileRenamer.FileRenamer = DirectCast(OpenPlugin(NewPluginWindow(), "FileRenamer"), FileRenamer.FileRenamer)
+                 AddRule(renamer, "a", "b")
+                 renamer.txtPath.Text = folder
+                 Assert.Equal({"2 files were renamed.", "1 files could not be renamed."}, Answering("", AddressOf renamer.btnScan.PerformClick))
+             End Sub)
+        Assert.Equal({"a.txt", "b.txt", "xb.txt", "yb.txt"}, Directory.GetFiles(folder).Select(AddressOf Path.GetFileName).OrderBy(Function(file) file))
+    End Sub
+
+    <Fact>
     Public Sub FileRenamerRefusesABadOrDuplicateRuleAndAScanWithoutAFolderOrARule()
         OnUi(Sub()
                  Dim renamer As FileRenamer.FileRenamer = DirectCast(OpenPlugin(NewPluginWindow(), "FileRenamer"), FileRenamer.FileRenamer)
@@ -107,6 +122,19 @@ Public Class PluginTests
                  Assert.Equal({CStr(IO.File.GetLastAccessTime(file)), CStr(IO.File.GetCreationTime(file)), CStr(IO.File.GetLastWriteTime(file))},
                               {analyzr.txtAccess.Text, analyzr.txtCreate.Text, analyzr.txtWritten.Text})
              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub FileAnalyzrReportsAFileItCannotReadAndRestoresTheCursor()
+        Dim file As String = Path.Combine(NewFolder(), "locked.txt")
+        IO.File.WriteAllText(file, "x")
+        Using lock As New FileStream(file, FileMode.Open, FileAccess.Read, FileShare.None)
+            OnUi(Sub()
+                     Dim analyzr As FileAnalyzr.FileAnalyzr = DirectCast(OpenPlugin(NewPluginWindow(), "FileAnalyzr"), FileAnalyzr.FileAnalyzr)
+                     Assert.Contains(file, Assert.Single(Answering(file, AddressOf analyzr.Button1.PerformClick)))
+                     Assert.Equal(Cursors.Default, analyzr.Cursor)
+                 End Sub)
+        End Using
     End Sub
 
 End Class
