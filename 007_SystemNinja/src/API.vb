@@ -467,9 +467,9 @@ Public Class API
                 Try
                     Proc.Kill()
                 Catch ex As Exception
-                    ' The first process that cannot be killed stops the remaining ones in both
-                    ' branches.
-                    Exit Sub
+                    ' A process that cannot be killed is passed over, in both branches, and the
+                    ' remaining ones are still killed.
+                    Continue For
                 End Try
             Next
         Else
@@ -478,7 +478,7 @@ Public Class API
                 Try
                     Proc.Kill()
                 Catch ex As Exception
-                    Exit For
+                    Continue For
                 End Try
             Next
         End If
@@ -539,6 +539,7 @@ Public Class API
                     Return True
                 End If
             Else
+                reg.Close()
                 Return True
             End If
 

@@ -8,7 +8,8 @@ Public Class DirectoryMounter
     Dim user_data_directory As String
     Dim user_names As List(Of String) = New List(Of String)
     ''' <summary>
-    ''' Set when the directory is missing or construction throws; read through InitializedCorrectly.
+    ''' Set when the directory is missing, holds neither a Users nor a Documents and Settings folder,
+    ''' or construction throws; read through InitializedCorrectly.
     ''' </summary>
     Dim serious_error_occured As Boolean = False
     ''' <summary>
@@ -33,6 +34,9 @@ Public Class DirectoryMounter
                 user_data_directory = "Users"    'The nomenclature for the data directory that windows uses may be different depending on the version of windows
             ElseIf IO.Directory.Exists(root_alias + "\Documents and Settings") Then
                 user_data_directory = "Documents and Settings"
+            Else
+                serious_error_occured = True
+                Exit Sub
             End If
             'Get a collection of user names so that the subdirectory paths can be returned
             For Each user_path As String In IO.Directory.GetDirectories(root_alias + "\" + user_data_directory)

@@ -59,7 +59,7 @@ Partial Public Class UI
                             scan_locations.Add(drive)
                         Next
                     ElseIf cboDriveMode.Text = routines_language.get_string("Only scan the system drive") Then
-                        scan_locations.Add("C:\")
+                        scan_locations.Add(Environment.ExpandEnvironmentVariables("%SystemDrive%\"))
                     ElseIf (cboDriveMode.Text = routines_language.get_string("Scan all available drives")) Then
                         Dim drives() As String = System.IO.Directory.GetLogicalDrives
                         For Each drive As String In drives
@@ -79,16 +79,14 @@ Partial Public Class UI
                         AnalysisWorker.WorkerReportsProgress = False
                         AnalysisWorker.WorkerSupportsCancellation = True
                         AnalysisWorker.RunWorkerAsync(scan_locations)
+                        ' The label only becomes "Cancel" once the worker has been started.
+                        btnScan.Text = routines_language.get_string("Cancel")
+                        pnlSettings.Enabled = False
                     Catch ex As Exception
                         write_error(ex)
                         display_tooltip_alert(routines_language.get_string("The scanning engine is currently busy. Please try again."))
-                        Cursor = Cursors.Default
+                        scan_completed()
                     End Try
-
-                    ' The label only becomes "Cancel" after the worker has been started, or after
-                    ' the catch above has run.
-                    btnScan.Text = routines_language.get_string("Cancel")
-                    pnlSettings.Enabled = False
 
                 ElseIf btnFolder.Checked = True Then
                     Dim fbd As New FolderBrowserDialog
@@ -104,14 +102,13 @@ Partial Public Class UI
                             AnalysisWorker.WorkerReportsProgress = False
                             AnalysisWorker.WorkerSupportsCancellation = True
                             AnalysisWorker.RunWorkerAsync(scan_locations)
+                            btnScan.Text = routines_language.get_string("Cancel")
+                            pnlSettings.Enabled = False
                         Catch ex As Exception
                             write_error(ex)
                             display_tooltip_alert(routines_language.get_string("The scanning engine is currently busy. Please try again."))
                             scan_completed()
                         End Try
-
-                        btnScan.Text = routines_language.get_string("Cancel")
-                        pnlSettings.Enabled = False
                     Else
                         Cursor = Cursors.Default 'the user cancelled out of folder selection
                     End If
@@ -564,10 +561,13 @@ Partial Public Class UI
                         End If
 
                         ' A plugin without a matching .png beside it is not listed at all. The
-                        ' full assembly name serves as both the image key and the item's image.
+                        ' full assembly name serves as both the image key and the item's image,
+                        ' which is read into memory once, so the file is not kept open.
                         If System.IO.File.Exists(infile.Replace(".dll", ".png")) Then
-                            Dim plugin_icon As Bitmap = Image.FromStream(System.IO.File.OpenRead(infile.Replace(".dll", ".png")))
-                            ExecutableImages.Images.Add(plugin_folder, plugin_icon)
+                            If Not ExecutableImages.Images.ContainsKey(plugin_folder) Then
+                                Dim plugin_icon As Bitmap = Image.FromStream(New System.IO.MemoryStream(System.IO.File.ReadAllBytes(infile.Replace(".dll", ".png"))))
+                                ExecutableImages.Images.Add(plugin_folder, plugin_icon)
+                            End If
                             lvTools.Items.Add(current_folder, plugin_folder)
                         End If
                     End If

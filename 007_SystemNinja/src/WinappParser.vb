@@ -68,15 +68,15 @@ Public Class WinappParser
                         os = os.Remove(3)
                         Dim version_str As String = line.Replace("DetectOS=", "")
                         If version_str.StartsWith("|") And version_str.EndsWith("|") Then
-                            If CSng(os.Trim("|"c)) = CSng(version_str.Trim("|"c)) Then
+                            If Single.Parse(os.Trim("|"c), Globalization.CultureInfo.InvariantCulture) = Single.Parse(version_str.Trim("|"c), Globalization.CultureInfo.InvariantCulture) Then
                                 'it matches
                             Else
                                 Return False
                             End If
                         ElseIf version_str.StartsWith("|") Then
-                            If CSng(os.Trim("|"c)) > CSng(version_str.Trim("|"c)) Then Return False
+                            If Single.Parse(os.Trim("|"c), Globalization.CultureInfo.InvariantCulture) > Single.Parse(version_str.Trim("|"c), Globalization.CultureInfo.InvariantCulture) Then Return False
                         ElseIf version_str.EndsWith("|") Then
-                            If CSng(os.Trim("|"c)) < CSng(version_str.Trim("|"c)) Then Return False
+                            If Single.Parse(os.Trim("|"c), Globalization.CultureInfo.InvariantCulture) < Single.Parse(version_str.Trim("|"c), Globalization.CultureInfo.InvariantCulture) Then Return False
                         End If
                     End If
                 Catch ex As Exception

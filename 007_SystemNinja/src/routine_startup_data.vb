@@ -204,6 +204,7 @@ Module routine_startup_data
                 For i = 0 To UBound(regKey.GetValueNames)
                     add_item(regKey.GetValueNames(i), "HKLM:" & key, regKey.GetValue(regKey.GetValueNames(i)).ToString.Trim(Chr(34)))
                 Next
+                regKey.Close()
             Catch ex As Exception
                 write_error(ex)
             End Try
@@ -214,6 +215,7 @@ Module routine_startup_data
                 For i = 0 To UBound(regKey.GetValueNames)
                     add_item(regKey.GetValueNames(i), "HKCU:" & key, regKey.GetValue(regKey.GetValueNames(i)).ToString.Trim(Chr(34)))
                 Next
+                regKey.Close()
             Catch ex As Exception
                 write_error(ex)
             End Try
@@ -232,6 +234,7 @@ Module routine_startup_data
                 ' """C:\App\a.exe""" becomes C:\App\a.exe, while quotes inside the command stay.
                 add_item(regKey.GetValueNames(i), "HKLM:Run", regKey.GetValue(regKey.GetValueNames(i)).ToString.Trim(Chr(34)))
             Next
+            regKey.Close()
         Catch ex As Exception
             write_error(ex)
         End Try
@@ -245,6 +248,7 @@ Module routine_startup_data
             For i = 0 To UBound(regKey.GetValueNames)
                 add_item(regKey.GetValueNames(i), "HKLM:RunOnce", regKey.GetValue(regKey.GetValueNames(i)).ToString.Trim(Chr(34)))
             Next
+            regKey.Close()
         Catch ex As Exception
             write_error(ex)
         End Try
@@ -256,6 +260,7 @@ Module routine_startup_data
             For i = 0 To UBound(regKey.GetValueNames)
                 add_item(regKey.GetValueNames(i), "HKCU:RunOnce", regKey.GetValue(regKey.GetValueNames(i)).ToString.Trim(Chr(34)))
             Next
+            regKey.Close()
         Catch ex As Exception
             write_error(ex)
         End Try
@@ -266,6 +271,7 @@ Module routine_startup_data
             For i = 0 To UBound(regKey.GetValueNames)
                 add_item(regKey.GetValueNames(i), "HKCU:Run", regKey.GetValue(regKey.GetValueNames(i)).ToString.Trim(Chr(34)))
             Next
+            regKey.Close()
         Catch ex As Exception
             write_error(ex)
         End Try

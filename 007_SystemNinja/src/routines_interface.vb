@@ -76,7 +76,7 @@ Module routines_interface
                 ' comparison; otherwise they compare as text. For example, "10" sorts after "9" as
                 ' numbers but before it as text.
                 If IsNumeric(string_x) And IsNumeric(string_y) Then
-                    Return Val(string_x).CompareTo(Val(string_y))
+                    Return CDbl(string_x).CompareTo(CDbl(string_y))
                 ElseIf IsDate(string_x) And IsDate(string_y) Then
                     Return DateTime.Parse(string_x).CompareTo(DateTime.Parse(string_y))
                 Else
@@ -85,7 +85,7 @@ Module routines_interface
             Else
                 ' Descending order swaps the operands rather than negating the result.
                 If IsNumeric(string_x) And IsNumeric(string_y) Then
-                    Return Val(string_y).CompareTo(Val(string_x))
+                    Return CDbl(string_y).CompareTo(CDbl(string_x))
                 ElseIf IsDate(string_x) And IsDate(string_y) Then
                     Return DateTime.Parse(string_y).CompareTo(DateTime.Parse(string_x))
                 Else

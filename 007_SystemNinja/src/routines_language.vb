@@ -43,14 +43,14 @@ Module routines_language
 
             TranslateForms(UI, My.Forms.frmBrowserRunning, My.Forms.frmDeletionWarning, My.Forms.frmDriveSelector, My.Forms.frmIgnoreScripts, My.Forms.frmIncludeFolder, My.Forms.frmUpdateAvailable)
 
-            ' The current selection is read before the items are cleared, and is then looked up as
-            ' a key itself.
-            Dim existing_drive_mode As String = UI.cboDriveMode.Text
+            ' The current selection's position is read before the items are cleared, and the same
+            ' position is selected again in the new language.
+            Dim existing_drive_mode As Integer = UI.cboDriveMode.SelectedIndex
             UI.cboDriveMode.Items.Clear()
             UI.cboDriveMode.Items.Add(get_string("Show the Drive Selector dialog"))
             UI.cboDriveMode.Items.Add(get_string("Only scan the system drive"))
             UI.cboDriveMode.Items.Add(get_string("Scan all available drives"))
-            UI.cboDriveMode.Text = get_string(existing_drive_mode)
+            UI.cboDriveMode.SelectedIndex = existing_drive_mode
 
 
             UI.btnFolder.Text = get_string("Scan Folder")

@@ -9,6 +9,7 @@ Module routines_ninjascript
     Private reg(1) As String
 
     Sub execute_scripts()
+        Dim script As IO.StreamReader = Nothing
         Try
             For Each scriptFile As String In Directory.GetFiles(ScriptsDir, "*.ninjascript", SearchOption.AllDirectories)
                 Dim isGameScript As Boolean = False
@@ -16,7 +17,7 @@ Module routines_ninjascript
                 ' in that file is skipped, as nothing sets it back to True.
                 Dim cmdOK As Boolean = True
                 Dim scriptName As String = get_string("NinjaScript Entry")
-                Dim script As IO.StreamReader = New IO.StreamReader(scriptFile)
+                script = New IO.StreamReader(scriptFile)
                 While script.Peek > -1
                     Dim cmd As String = script.ReadLine.ToString
 
@@ -59,6 +60,7 @@ Module routines_ninjascript
             Next
         Catch ex As Exception
             ' One error ends the whole loop, so later files are not run.
+            If script IsNot Nothing Then script.Close()
             write_error(ex.Message)
         End Try
 

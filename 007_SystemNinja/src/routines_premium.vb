@@ -16,8 +16,9 @@ Module routines_premium
         If IO.File.Exists(InputFile) Then
             ' Any error ends reading of the remaining lines. Settings applied before the error
             ' stay in effect.
+            Dim FileReader As IO.StreamReader = Nothing
             Try
-                Dim FileReader = New IO.StreamReader(InputFile)
+                FileReader = New IO.StreamReader(InputFile)
                 ' Each line is checked against every key, so a later AppName or Theme line
                 ' overrides an earlier one.
                 While FileReader.Peek() > -1
@@ -84,6 +85,8 @@ Module routines_premium
                 End While
             Catch ex As Exception
                 write_error(ex.Message)
+            Finally
+                If FileReader IsNot Nothing Then FileReader.Close()
             End Try
         End If
     End Sub

@@ -8,12 +8,12 @@ Module winapp_parser
     ''' </summary>
     Public Sub parse_winapp(winfile As String)
         Dim line As String
-        Dim entry As String = Nothing
+        Dim entry As String = ""
+        Dim reader As IO.StreamReader = Nothing
         Try
             ' Returning here still runs the Finally block, so scan_completed is called even for a
             ' missing file.
             If Not IO.File.Exists(winfile) Then Return
-            Dim reader As IO.StreamReader
             reader = New StreamReader(winfile)
             While reader.Peek() > -1
 
@@ -35,6 +35,7 @@ Module winapp_parser
             write_error(ex)
 
         Finally
+            If reader IsNot Nothing Then reader.Close()
             UI.scan_completed()
         End Try
     End Sub
@@ -78,20 +79,20 @@ Module winapp_parser
                     Dim winapp2_version = line.Replace("DetectOS" & "=", "")
                     If winapp2_version.StartsWith("|") And winapp2_version.EndsWith("|") Then
 
-                        If Not CSng(major_minor_dd.Trim("|")) = CSng(winapp2_version.Trim("|")) Then
+                        If Not Single.Parse(major_minor_dd.Trim("|"), Globalization.CultureInfo.InvariantCulture) = Single.Parse(winapp2_version.Trim("|"), Globalization.CultureInfo.InvariantCulture) Then
                             'skip this line.  OS too old or too new
                             Exit For
                         End If
                     Else
                         If winapp2_version.StartsWith("|") Then
-                            If CSng(major_minor_dd.Trim("|")) > CSng(winapp2_version.Trim("|")) Then
+                            If Single.Parse(major_minor_dd.Trim("|"), Globalization.CultureInfo.InvariantCulture) > Single.Parse(winapp2_version.Trim("|"), Globalization.CultureInfo.InvariantCulture) Then
                                 'skip this line.  OS too new
                                 Exit For
                             End If
                         End If
 
                         If winapp2_version.EndsWith("|") Then
-                            If CSng(major_minor_dd.Trim("|")) < CSng(winapp2_version.Trim("|")) Then
+                            If Single.Parse(major_minor_dd.Trim("|"), Globalization.CultureInfo.InvariantCulture) < Single.Parse(winapp2_version.Trim("|"), Globalization.CultureInfo.InvariantCulture) Then
                                 'skip this line.  OS too old
                                 Exit For
                             End If

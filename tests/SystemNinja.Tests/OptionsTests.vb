@@ -161,7 +161,7 @@ Public Class OptionsTests
                  Assert.Equal("", ErrorLog())
                  window.boxDebug.Checked = True
                  ScanDrives(window)
-                 Assert.Contains("C:\", ErrorLog())
+                 Assert.Contains(Environment.ExpandEnvironmentVariables("%SystemDrive%\"), ErrorLog())
              End Sub)
     End Sub
 
