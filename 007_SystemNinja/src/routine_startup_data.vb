@@ -141,7 +141,7 @@ Module routine_startup_data
             Case "atiptaxx" : Return "Controller for inbuilt audio. Can be safely removed."
             Case "Cmaudio" : Return "Controller for inbuilt audio - not required and can be safely removed."
             Case "CTDVDDet" : Return "Auto-detect and play DVD with certain software - not required."
-            Case "cftmon.exe" : Return "Alternate language input driver for Office XP - Not required but cannot usually be removed."
+            Case "ctfmon.exe" : Return "Alternate language input driver for Office XP - Not required but cannot usually be removed."
             Case "CTHELPER" : Return "Plugin manager for creative drivers. Can be safely removed."
             Case "jusched-Java Quick Start" : Return "Autostarts certain Java components. Can be safely removed."
             Case "UfSeAgnt.exe" : Return "Component of Trend Micro Internet Security. Should NOT be deleted."
@@ -199,7 +199,7 @@ Module routine_startup_data
     Private Sub read_x64_registry_startups()
         For Each key As String In {"Run", "RunOnce"}
             Try
-                regKey = Registry.LocalMachine.OpenSubKey("Software\WOW6432Node\Microsoft\Windows\CurrentVersion\" & key, True)
+                regKey = Registry.LocalMachine.OpenSubKey("Software\WOW6432Node\Microsoft\Windows\CurrentVersion\" & key)
 
                 For i = 0 To UBound(regKey.GetValueNames)
                     add_item(regKey.GetValueNames(i), "HKLM:" & key, regKey.GetValue(regKey.GetValueNames(i)).ToString.Trim(Chr(34)))
@@ -225,9 +225,9 @@ Module routine_startup_data
     Private Sub read_x86_registry_startups()
         Try
             ' Each key has its own Try. A missing key, which makes GetValueNames fail on Nothing,
-            ' or a key that can't be opened for writing, is logged and the remaining keys are
-            ' still read.
-            regKey = Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True)
+            ' or a key that can't be opened, is logged and the remaining keys are still read. The
+            ' machine keys are opened for reading only.
+            regKey = Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run")
 
             For i = 0 To UBound(regKey.GetValueNames)
                 ' Lists the value name with its data, trimming double quotes only from the ends.
@@ -243,7 +243,7 @@ Module routine_startup_data
         Try
             ' Read after HKLM Run, so a RunOnce value with the same name as a Run value is dropped
             ' by add_item.
-            regKey = Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\RunOnce", True)
+            regKey = Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\RunOnce")
 
             For i = 0 To UBound(regKey.GetValueNames)
                 add_item(regKey.GetValueNames(i), "HKLM:RunOnce", regKey.GetValue(regKey.GetValueNames(i)).ToString.Trim(Chr(34)))
