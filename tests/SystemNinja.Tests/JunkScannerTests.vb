@@ -123,6 +123,11 @@ Public Class JunkScannerTests
     Public Sub DeleteFilesRemovesTheSelectionAndDeleteEverythingTheRestOnlyAfterTheWarning()
         OnUi(Sub()
                  Dim window As System_Ninja.UI = NewWindow()
+                 ' A Continue here must not carry over to the warning closed without a button below.
+                 ScanFolder(window, JunkFolder())
+                 WhenDialogOpens(Sub(dialog) DirectCast(dialog, System_Ninja.frmDeletionWarning).btnRemove.PerformClick())
+                 Delete(window)
+                 Assert.Equal(0, window.lb.Items.Count)
                  Dim folder As String = JunkFolder()
                  ScanFolder(window, folder)
                  Row(window, "a.tmp").Selected = True
