@@ -3,7 +3,7 @@ Imports System_Ninja
 Public Class FileRenamer
     Dim files_renamed As Integer
     Dim files_failed As Integer
-    Private Sub Form1_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub FileRenamer_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         If (lbStrings.Items.Count > 0) Then
             For Each item As ListViewItem In lbStrings.Items
                 ' Load splits each saved entry at its first "|". "|" cannot appear in a file name,
@@ -13,17 +13,17 @@ Public Class FileRenamer
         End If
         lbStrings.Items.Clear()
     End Sub
-    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FileRenamer_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         lbStrings.Columns(0).Text = get_string("Original String")
         lbStrings.Columns(1).Text = get_string("Replacement String")
         txtOriginalString.Text = get_string("Replace")
         txtNewString.Text = get_string("this")
         API.translate_form(Me)
-        For Each file As String In API.getAssemblySettings()
+        For Each setting As String In API.getAssemblySettings()
             ' Saved rules are "original|replacement", split at the first "|". For example, "a|b"
             ' gives {"a", "b"}.
-            Dim str() As String = New String() {file.Substring(0, file.IndexOf("|")), file.Replace(file.Substring(0, file.IndexOf("|") + 1), "")}
-            lbStrings.Items.Add(New ListViewItem(str))
+            Dim rule() As String = New String() {setting.Substring(0, setting.IndexOf("|")), setting.Replace(setting.Substring(0, setting.IndexOf("|") + 1), "")}
+            lbStrings.Items.Add(New ListViewItem(rule))
         Next
     End Sub
     Private Function get_string(ByVal oldString As String) As String
@@ -42,13 +42,11 @@ Public Class FileRenamer
                     Exit Sub
                 End If
             Next
-            Dim row As String() = {txtOriginalString.Text, txtNewString.Text}
-            Dim listViewItem As New ListViewItem(row)
-            lbStrings.Items.Add(listViewItem)
+            lbStrings.Items.Add(New ListViewItem({txtOriginalString.Text, txtNewString.Text}))
         End If
     End Sub
 
-    Private Sub ButtonX1_Click(sender As Object, e As EventArgs) Handles btnScan.Click
+    Private Sub btnScan_Click(sender As Object, e As EventArgs) Handles btnScan.Click
         If (IO.Directory.Exists(txtPath.Text) = False) Then
             MessageBox.Show(get_string("You must select a valid directory"))
         Else
@@ -69,15 +67,12 @@ Public Class FileRenamer
     ''' Subfolders are handled before this folder's files. A rename that fails is counted and the
     ''' scan goes on; a folder that cannot be listed is skipped, and the parent folder carries on.
     ''' </summary>
-    Private Sub ScanFiles(rootFolder As String, fileExtension As String)
-        Dim subdirectories As String() = Nothing
+    Private Sub ScanFiles(rootFolder As String, searchPattern As String)
         Try
-            subdirectories = IO.Directory.GetDirectories(rootFolder)
-            For Each subdirectory As String In subdirectories
-                ScanFiles(subdirectory, fileExtension)
+            For Each subdirectory As String In IO.Directory.GetDirectories(rootFolder)
+                ScanFiles(subdirectory, searchPattern)
             Next
-            Dim files As String() = IO.Directory.GetFiles(rootFolder, fileExtension)
-            For Each file As String In files
+            For Each file As String In IO.Directory.GetFiles(rootFolder, searchPattern)
                 For Each item As ListViewItem In lbStrings.Items
                     ' An empty original would match every name, and Replace cannot replace it.
                     If (item.SubItems(0).Text <> "" And IO.Path.GetFileName(file).Contains(item.SubItems(0).Text) = True) Then
