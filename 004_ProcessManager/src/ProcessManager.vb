@@ -9,13 +9,13 @@ Public Class ProcessManager
     Dim stoprun As Boolean = False
     Dim running_id As New List(Of Integer)
 
-    Private Sub Form1_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub ProcessManager_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Ends the refresh loop in Timer1_Tick. Without this, the loop would keep running after
         ' the form closes.
         stoprun = True
     End Sub
 
-    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub ProcessManager_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         lvProcess.Columns.Clear()
         lvProcess.Columns.Add(translate_string("Process"), 185, HorizontalAlignment.Left)
         lvProcess.Columns.Add(translate_string("Program Path"), 200, HorizontalAlignment.Left)
@@ -39,7 +39,7 @@ Public Class ProcessManager
             Exit Sub
         End If
         For Each itm As ListViewItem In lvProcess.Items
-            Dim procid As Integer = itm.SubItems.Item(2).Text.ToString
+            Dim procid As Integer = itm.SubItems.Item(2).Text
             If itm.Selected = True Then
                 Try
                     Process.GetProcessById(procid).Kill()
@@ -79,29 +79,28 @@ Public Class ProcessManager
                 image_index = 0
             End If
 
-            Dim experimentalwat As Process() = Process.GetProcesses()
-            For Each procss As Process In experimentalwat
+            For Each proc As Process In Process.GetProcesses()
                 Try
-                    If Not running_id.Contains(procss.Id) Then
+                    If Not running_id.Contains(proc.Id) Then
 
                         ' The ID is recorded before anything that can throw. A process whose path
                         ' can't be read is caught below, never listed, and never retried.
-                        running_id.Add(procss.Id)
+                        running_id.Add(proc.Id)
 
-                        If procss.MainWindowTitle <> "" Then
-                            prc(0) = procss.MainWindowTitle & " (" & procss.ProcessName & ".exe)"
+                        If proc.MainWindowTitle <> "" Then
+                            prc(0) = proc.MainWindowTitle & " (" & proc.ProcessName & ".exe)"
                         Else
-                            prc(0) = procss.ProcessName & ".exe"
+                            prc(0) = proc.ProcessName & ".exe"
                         End If
 
-                        prc(1) = Process.GetProcessById(procss.Id).MainModule.FileName
-                        prc(2) = procss.Id
+                        prc(1) = Process.GetProcessById(proc.Id).MainModule.FileName
+                        prc(2) = proc.Id
                         ' Private bytes are shown in KiB with FormatNumber's default two decimals.
                         ' For example, 5242880 bytes gives "5,120.00 KiB".
-                        prc(3) = FormatNumber((procss.PrivateMemorySize64 / 1024)).ToString & " KiB"
+                        prc(3) = FormatNumber(proc.PrivateMemorySize64 / 1024) & " KiB"
                         itm = New ListViewItem(prc)
 
-                        If procss.Responding = False Then
+                        If proc.Responding = False Then
                             ' Programs under these paths are never marked red, even when they are
                             ' not responding.
                             If Not ((prc(1).Contains("\WindowsApps\") Or prc(1).Contains("\SystemApps\") Or prc(1).Contains("\SystemSettings.exe") Or prc(1).Contains("\wwahost.exe"))) Then
@@ -109,7 +108,7 @@ Public Class ProcessManager
                             End If
                         End If
 
-                        itm.Tag = procss.ProcessName
+                        itm.Tag = proc.ProcessName
 
                         Try
                             ' Falls back to the bundled icon when no icon can be extracted, so an
@@ -151,8 +150,7 @@ Public Class ProcessManager
                         lvitem.BackColor = Color.White
                     End If
 
-                    Dim prorammm As String = FormatNumber((proc.PrivateMemorySize64 / 1024)).ToString & "KiB"
-                    lvitem.SubItems.Item(3).Text = prorammm
+                    lvitem.SubItems.Item(3).Text = FormatNumber(proc.PrivateMemorySize64 / 1024) & "KiB"
 
                     If proc.MainWindowTitle <> "" Then
                         lvitem.SubItems(0).Text = proc.MainWindowTitle & " (" & proc.ProcessName & ".exe)"
@@ -191,8 +189,7 @@ Public Class ProcessManager
     Private Function extract_numbers(str As String) As Integer
         Try
             Dim extractednumber As String = Nothing
-            Dim extractedcharacter() As Char = str.ToCharArray()
-            For Each character As Char In extractedcharacter
+            For Each character As Char In str
                 If Char.IsDigit(character) Then
                     extractednumber += character
                 End If
@@ -222,18 +219,18 @@ Public Class ProcessManager
             Exit Sub
         End If
 
-        Dim ki As Integer = 0
+        Dim killed As Integer = 0
         ' GetProcessesByName expects the name without ".exe".
         For Each proc As Process In Process.GetProcessesByName(txtManualKill.Text.Replace(".exe", ""))
             Try
                 proc.Kill()
-                ki += 1
+                killed += 1
             Catch ex As Exception
                 MessageBoxEx.Show(translate_string("Could not kill process:") & " " & proc.ProcessName & ".exe - " & ex.Message)
             End Try
 
         Next
-        MessageBoxEx.Show(ki.ToString & " " & translate_string("instances of") & " " & txtManualKill.Text.Replace(".exe", "") & translate_string(".exe were killed"))
+        MessageBoxEx.Show(killed.ToString & " " & translate_string("instances of") & " " & txtManualKill.Text.Replace(".exe", "") & translate_string(".exe were killed"))
     End Sub
 
     Private Sub mnuProcessManager_Opening(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles mnuProcessManager.Opening
@@ -249,17 +246,17 @@ Public Class ProcessManager
     End Sub
 
     Private Sub KillAllInstancesToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles KillAllInstancesToolStripMenuItem.Click
-        Dim ki As Integer = 0
+        Dim killed As Integer = 0
         ' The row's Tag holds the bare process name; its text may carry the window title.
         For Each proc As Process In Process.GetProcessesByName(lvProcess.SelectedItems.Item(0).Tag)
             Try
                 proc.Kill()
-                ki += 1
+                killed += 1
             Catch ex As Exception
                 MessageBoxEx.Show(translate_string("Could not kill process:") & " " & proc.ProcessName & ".exe - " & ex.Message)
             End Try
         Next
-        MessageBoxEx.Show(ki.ToString & " " & translate_string("instances of") & " " & lvProcess.SelectedItems.Item(0).Tag & translate_string(".exe were killed"))
+        MessageBoxEx.Show(killed.ToString & " " & translate_string("instances of") & " " & lvProcess.SelectedItems.Item(0).Tag & translate_string(".exe were killed"))
     End Sub
 
     Private Sub ForceQuitToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ForceQuitToolStripMenuItem.Click
@@ -269,7 +266,7 @@ Public Class ProcessManager
 
     Private Sub EndProcessToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles EndProcessToolStripMenuItem.Click
         For Each itm As ListViewItem In lvProcess.Items
-            Dim procid As Integer = itm.SubItems.Item(2).Text.ToString
+            Dim procid As Integer = itm.SubItems.Item(2).Text
             If itm.Selected = True Then
                 ' CloseMainWindow asks the program to close. Close only releases this process
                 ' handle and does not end the process.
