@@ -134,7 +134,7 @@ Public Class ApiTests
         File.Copy("/bin/sleep", folder & "/ninjasleeper")
         Process.Start("chmod", "+x " & folder & "/ninjasleeper").WaitForExit()
         Using sleeper As Process = Process.Start(folder & "/ninjasleeper", "60")
-            Assert.True(API.ProcessRunning("ninjasleeper"))
+            Assert.True(Threading.SpinWait.SpinUntil(Function() API.ProcessRunning("ninjasleeper"), 5000))
             API.EndProcess("ninjasleeper.exe")
             Assert.True(sleeper.WaitForExit(5000))
         End Using

@@ -17,7 +17,7 @@ Public Class UtilitiesTests
     Public Sub ProcessRunningFindsAStartedProcessOnly()
         Dim util As New UtilFunctions
         Using sleeper As Process = Process.Start("sleep", "30")
-            Assert.True(util.ProcessRunning("sleep"))
+            Assert.True(Threading.SpinWait.SpinUntil(Function() util.ProcessRunning("sleep"), 5000))
             Assert.False(util.ProcessRunning("no-such-process-" & Guid.NewGuid().ToString("N")))
             sleeper.Kill()
         End Using
