@@ -15,10 +15,10 @@ Public Class FileAnalyzr
             Try
                 txtPath.Text = dialog.FileName
                 path = txtPath.Text
-                txtMD5.Text = GetMD5(path).ToString()
-                txtShA1.Text = GetSHA1(path).ToString()
-                txtSHA256.Text = GetSHA256(path).ToString()
-                txtCRC32.Text = GetCRC32(path).ToString()
+                txtMD5.Text = GetMD5(path)
+                txtShA1.Text = GetSHA1(path)
+                txtSHA256.Text = GetSHA256(path)
+                txtCRC32.Text = GetCRC32(path)
                 txtSize.Text = GetSize(path)
                 txtSizeKB.Text = GetSizeKB(path)
                 ' Only the first matching attribute is shown, with Hidden taking precedence over
@@ -33,12 +33,9 @@ Public Class FileAnalyzr
                     ' For example, Archive, which Windows sets on most ordinary files.
                     txtAttribute.Text = File.GetAttributes(path).ToString()
                 End If
-                Dim last_access_date As Date = IO.File.GetLastAccessTime(path)
-                txtAccess.Text = last_access_date
-                Dim date_created As Date = IO.File.GetCreationTime(path)
-                txtCreate.Text = date_created
-                Dim last_written_to As Date = IO.File.GetLastWriteTime(path)
-                txtWritten.Text = last_written_to
+                txtAccess.Text = IO.File.GetLastAccessTime(path)
+                txtCreate.Text = IO.File.GetCreationTime(path)
+                txtWritten.Text = IO.File.GetLastWriteTime(path)
             Catch ex As Exception
                 ' For example, the file is locked by another process or cannot be read.
                 MsgBox(ex.Message, MsgBoxStyle.Critical)
@@ -49,7 +46,7 @@ Public Class FileAnalyzr
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub Form1(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FileAnalyzr_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         System_Ninja.API.translate_form(Me)
 
     End Sub
@@ -128,15 +125,13 @@ Public Class FileAnalyzr
     End Function
 
     Function GetSize(filename As String) As Double
-        Dim finfo As New IO.FileInfo(filename)
-        Return finfo.Length
+        Return New IO.FileInfo(filename).Length
 
     End Function
 
     Function GetSizeKB(filename As String) As Double
-        Dim finfo As New IO.FileInfo(filename)
         ' For example, 1536 bytes gives 1.5.
-        Return finfo.Length / 1024
+        Return New IO.FileInfo(filename).Length / 1024
 
     End Function
 
