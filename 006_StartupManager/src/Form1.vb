@@ -23,7 +23,7 @@ Public Class Form1
 
     Sub startup_items_scan()
         Me.Cursor = Cursors.WaitCursor
-        'Begin alibration
+        'Begin calibration
         lbStartup.Items.Clear()
         Dim regkey As RegistryKey
         'Begin old task items
@@ -100,7 +100,6 @@ Public Class Form1
         'Begin HKLM Rundata
         On Error Resume Next
         regkey = Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run")
-        Dim keys = regkey.GetValueNames()
         For i = 0 To UBound(regkey.GetValueNames())
             ' Trim removes only leading and trailing quote marks. For example, "C:\a.exe" becomes
             ' C:\a.exe.
@@ -108,54 +107,47 @@ Public Class Form1
         Next
         'Begin Wow64 HKLM Rundata
         regkey = Registry.LocalMachine.OpenSubKey("Software\WOW6432Node\Microsoft\Windows\CurrentVersion\Run")
-        keys = regkey.GetValueNames()
         For i = 0 To UBound(regkey.GetValueNames())
             add_item(regkey.GetValueNames()(i), "HKLM:Run", regkey.GetValue(regkey.GetValueNames()(i)).ToString.Trim(""""c))
         Next
         'Begin HKCU Rundata
         On Error Resume Next
         regkey = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True)
-        keys = regkey.GetValueNames()
         For i = 0 To UBound(regkey.GetValueNames())
             add_item(regkey.GetValueNames()(i), "HKCU:Run", regkey.GetValue(regkey.GetValueNames()(i)).ToString.Trim(""""c))
         Next
         'Begin Wow64 HKCU Rundata
         On Error Resume Next
         regkey = Registry.CurrentUser.OpenSubKey("Software\WOW6432Node\Microsoft\Windows\CurrentVersion\Run", True)
-        keys = regkey.GetValueNames()
         For i = 0 To UBound(regkey.GetValueNames())
             add_item(regkey.GetValueNames()(i), "HKCU:Run", regkey.GetValue(regkey.GetValueNames()(i)).ToString.Trim(""""c))
         Next
         'Begin HKLM RunOnce
         On Error Resume Next
         regkey = Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\RunOnce")
-        keys = regkey.GetValueNames()
         For i = 0 To UBound(regkey.GetValueNames())
             add_item(regkey.GetValueNames()(i), "HKLM:RunOnce", regkey.GetValue(regkey.GetValueNames()(i)).ToString.Trim(""""c))
         Next
         'Begin Wow64 HKLM RunOnce
         On Error Resume Next
         regkey = Registry.LocalMachine.OpenSubKey("Software\WOW6432Node\Microsoft\Windows\CurrentVersion\RunOnce")
-        keys = regkey.GetValueNames()
         For i = 0 To UBound(regkey.GetValueNames())
             add_item(regkey.GetValueNames()(i), "HKLM:RunOnce", regkey.GetValue(regkey.GetValueNames()(i)).ToString.Trim(""""c))
         Next
         'Begin HKCU RunOnce
         On Error Resume Next
         regkey = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\RunOnce", True)
-        keys = regkey.GetValueNames()
         For i = 0 To UBound(regkey.GetValueNames())
             add_item(regkey.GetValueNames()(i), "HKCU:RunOnce", regkey.GetValue(regkey.GetValueNames()(i)).ToString.Trim(""""c))
         Next
         'Begin Wow64 HKCU RunOnce
         On Error Resume Next
         regkey = Registry.CurrentUser.OpenSubKey("Software\WOW6432Node\Microsoft\Windows\CurrentVersion\RunOnce", True)
-        keys = regkey.GetValueNames()
         For i = 0 To UBound(regkey.GetValueNames())
             add_item(regkey.GetValueNames()(i), "HKCU:RunOnce", regkey.GetValue(regkey.GetValueNames()(i)).ToString.Trim(""""c))
         Next
 
-        'End callibration
+        'End calibration
         Me.Cursor = Cursors.Default
     End Sub
 
@@ -181,9 +173,8 @@ Public Class Form1
     ''' Exact, case-sensitive match on the first column only.
     ''' </summary>
     Private Function item_already_exists(ByVal item As String) As Boolean
-        For Each itm2 As ListViewItem In lbStartup.Items
-            Dim colitem As String = itm2.SubItems(0).Text
-            If colitem = item Then
+        For Each row As ListViewItem In lbStartup.Items
+            If row.SubItems(0).Text = item Then
                 Return True
             End If
         Next
@@ -191,55 +182,55 @@ Public Class Form1
     End Function
 
     Private Sub strtRemove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles strtRemove.Click
-        Dim selMod As ListViewItem
-        Dim selMod_Name As String
-        Dim Type As String
-        For Each selMod In lbStartup.Items
-            Type = selMod.SubItems(1).Text
-            selMod_Name = selMod.SubItems(0).Text
-            If selMod.Selected() Then
+        Dim selItem As ListViewItem
+        Dim selItem_Name As String
+        Dim run_type As String
+        For Each selItem In lbStartup.Items
+            run_type = selItem.SubItems(1).Text
+            selItem_Name = selItem.SubItems(0).Text
+            If selItem.Selected() Then
                 ' These labels must match the translated text written into column 1 by the scan.
                 ' Otherwise no branch matches and nothing is removed.
-                If Type = translate_string("HKLM:Run") Or Type = translate_string("HKCU:Run") Then
+                If run_type = translate_string("HKLM:Run") Or run_type = translate_string("HKCU:Run") Then
                     On Error Resume Next
                     ' The listed hive is not trusted. The value name is deleted from all four Run
                     ' keys, because deduplication may have merged them into one row. Missing keys
                     ' or values are skipped.
-                    My.Computer.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True).DeleteValue(selMod_Name)
-                    My.Computer.Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True).DeleteValue(selMod_Name)
-                    My.Computer.Registry.LocalMachine.OpenSubKey("Software\WOW6432Node\Microsoft\Windows\CurrentVersion\Run", True).DeleteValue(selMod_Name)
-                    My.Computer.Registry.CurrentUser.OpenSubKey("Software\WOW6432Node\Microsoft\Windows\CurrentVersion\Run", True).DeleteValue(selMod_Name)
-                    selMod.Remove()
+                    My.Computer.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True).DeleteValue(selItem_Name)
+                    My.Computer.Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True).DeleteValue(selItem_Name)
+                    My.Computer.Registry.LocalMachine.OpenSubKey("Software\WOW6432Node\Microsoft\Windows\CurrentVersion\Run", True).DeleteValue(selItem_Name)
+                    My.Computer.Registry.CurrentUser.OpenSubKey("Software\WOW6432Node\Microsoft\Windows\CurrentVersion\Run", True).DeleteValue(selItem_Name)
+                    selItem.Remove()
                     Me.Cursor = Cursors.Default
                     ' Only the first selected item is handled. The list does not allow
                     ' multi-select.
                     Exit Sub
-                ElseIf Type = translate_string("HKLM:RunOnce") Or Type = translate_string("HKCU:RunOnce") Then
+                ElseIf run_type = translate_string("HKLM:RunOnce") Or run_type = translate_string("HKCU:RunOnce") Then
                     On Error Resume Next
-                    My.Computer.Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\RunOnce", True).DeleteValue(selMod_Name)
-                    My.Computer.Registry.LocalMachine.OpenSubKey("Software\WOW6432Node\Microsoft\Windows\CurrentVersion\RunOnce", True).DeleteValue(selMod_Name)
-                    My.Computer.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\RunOnce", True).DeleteValue(selMod_Name)
-                    My.Computer.Registry.CurrentUser.OpenSubKey("Software\WOW6432Node\Microsoft\Windows\CurrentVersion\RunOnce", True).DeleteValue(selMod_Name)
-                    selMod.Remove()
+                    My.Computer.Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\RunOnce", True).DeleteValue(selItem_Name)
+                    My.Computer.Registry.LocalMachine.OpenSubKey("Software\WOW6432Node\Microsoft\Windows\CurrentVersion\RunOnce", True).DeleteValue(selItem_Name)
+                    My.Computer.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\RunOnce", True).DeleteValue(selItem_Name)
+                    My.Computer.Registry.CurrentUser.OpenSubKey("Software\WOW6432Node\Microsoft\Windows\CurrentVersion\RunOnce", True).DeleteValue(selItem_Name)
+                    selItem.Remove()
                     Me.Cursor = Cursors.Default
                     Exit Sub
-                ElseIf Type.StartsWith(translate_string("User Startup")) Or Type.StartsWith(translate_string("Common Startup")) Then
+                ElseIf run_type.StartsWith(translate_string("User Startup")) Or run_type.StartsWith(translate_string("Common Startup")) Then
                     On Error Resume Next
-                    If Type.StartsWith(translate_string("Common Startup")) Then
-                        My.Computer.FileSystem.DeleteFile("C:\ProgramData\Microsoft\Windows\Start Menu\Programs\Startup\" + selMod_Name)
+                    If run_type.StartsWith(translate_string("Common Startup")) Then
+                        My.Computer.FileSystem.DeleteFile("C:\ProgramData\Microsoft\Windows\Start Menu\Programs\Startup\" + selItem_Name)
                     Else
-                        My.Computer.FileSystem.DeleteFile(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + "\Microsoft\Windows\Start Menu\Programs\Startup\" + selMod_Name)
+                        My.Computer.FileSystem.DeleteFile(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + "\Microsoft\Windows\Start Menu\Programs\Startup\" + selItem_Name)
                     End If
-                    selMod.Remove()
+                    selItem.Remove()
                     Me.Cursor = Cursors.Default
                     Exit Sub
-                ElseIf Type.StartsWith(translate_string("Scheduled Task")) Then
+                ElseIf run_type.StartsWith(translate_string("Scheduled Task")) Then
                     On Error Resume Next
                     ' The name alone does not say which task folder it came from, so both are
                     ' tried.
-                    My.Computer.FileSystem.DeleteFile("C:\Windows\Tasks\" + selMod_Name)
-                    My.Computer.FileSystem.DeleteFile("C:\Windows\System32\Tasks\" + selMod_Name)
-                    selMod.Remove()
+                    My.Computer.FileSystem.DeleteFile("C:\Windows\Tasks\" + selItem_Name)
+                    My.Computer.FileSystem.DeleteFile("C:\Windows\System32\Tasks\" + selItem_Name)
+                    selItem.Remove()
 
                 End If
             End If
