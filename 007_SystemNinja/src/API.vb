@@ -583,7 +583,7 @@ Public Class API
 
             Dim sr As New StreamReader(OriginalIniPath)
             While sr.Peek > -1
-                Dim inLine As String = sr.ReadLine.ToString
+                Dim inLine As String = sr.ReadLine
                 ' A header "[Foo *]" gives the type "Foo " with its trailing space. A header
                 ' without "*]" keeps its closing bracket, so "[Foo]" gives "Foo]".
                 If inLine.StartsWith("[") Then RegType = inLine.Replace("[", "") : RegType = RegType.Replace("*]", "") : line_cnt += 1
@@ -711,7 +711,6 @@ Public Class API
 
         For Each entry In GetStartupItems()
             itms = New String(2) {}
-            itm = New ListViewItem
             ' In VB a Nothing string compares equal to "", so the first test already covers
             ' Nothing. Blank and single-space names are shown as "Unknown Item".
             If entry.ItemName = "" Or entry.ItemName = " " Or entry.ItemName = Nothing Then

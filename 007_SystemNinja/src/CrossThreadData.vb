@@ -17,7 +17,7 @@ Public Class CrossThreadData
             exclusion_list.Add(item)
         Next
 
-        exclusion_list.Add("C:\Users\" & Environment.UserName.ToString & "\AppData\Local\Microsoft\Windows\History\desktop.ini")
+        exclusion_list.Add("C:\Users\" & Environment.UserName & "\AppData\Local\Microsoft\Windows\History\desktop.ini")
         exclusion_list.Add("update-config.json")
         exclusion_list.Add("CleanSync.exe.log")
         exclusion_list.Add("System Ninja.exe.log")

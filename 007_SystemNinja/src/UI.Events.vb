@@ -55,14 +55,12 @@ Partial Public Class UI
                     If cboDriveMode.Text = routines_language.get_string("Show the Drive Selector dialog") Then
                         frmDriveSelector.ShowDialog()
                         For Each device As System.Windows.Forms.ListViewItem In frmDriveSelector.lbDrives.CheckedItems
-                            Dim drive As String = device.SubItems(0).Text
-                            scan_locations.Add(drive)
+                            scan_locations.Add(device.SubItems(0).Text)
                         Next
                     ElseIf cboDriveMode.Text = routines_language.get_string("Only scan the system drive") Then
                         scan_locations.Add(Environment.ExpandEnvironmentVariables("%SystemDrive%\"))
                     ElseIf (cboDriveMode.Text = routines_language.get_string("Scan all available drives")) Then
-                        Dim drives() As String = System.IO.Directory.GetLogicalDrives
-                        For Each drive As String In drives
+                        For Each drive As String In System.IO.Directory.GetLogicalDrives
                             ' GetLogicalDrives also lists drives with no media, such as an empty
                             ' card reader. Directory.Exists filters those out.
                             If System.IO.Directory.Exists(drive) Then
@@ -91,9 +89,7 @@ Partial Public Class UI
                 ElseIf btnFolder.Checked = True Then
                     Dim fbd As New FolderBrowserDialog
                     fbd.ShowNewFolderButton = False
-                    Dim result As DialogResult = fbd.ShowDialog()
-
-                    If result = DialogResult.OK Then
+                    If fbd.ShowDialog() = DialogResult.OK Then
 
                         scan_locations.Add(fbd.SelectedPath)
                         start_progress_marquee(True)
@@ -430,7 +426,7 @@ Partial Public Class UI
 
     End Sub
 
-    Private Sub Form1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles btnScan.KeyDown, lb.KeyDown, btnDelete.KeyDown, txtSearch.KeyDown
+    Private Sub Scanner_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles btnScan.KeyDown, lb.KeyDown, btnDelete.KeyDown, txtSearch.KeyDown
 
         ' This handler is wired to four controls. Ctrl+F toggles the search bar only when there
         ' are results to search.
@@ -447,7 +443,7 @@ Partial Public Class UI
 
     End Sub
 
-    Private Sub ListviewTools_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lvTools.Click
+    Private Sub lvTools_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lvTools.Click
         Try
             For Each listitm As System.Windows.Forms.ListViewItem In lvTools.Items
                 If listitm.Selected Then
@@ -548,30 +544,30 @@ Partial Public Class UI
             If IO.Directory.Exists(ApplicationDirectory & "\plugins\") Then
                 For Each infile As String In IO.Directory.GetFiles(ApplicationDirectory & "\plugins\", "*.*", System.IO.SearchOption.AllDirectories)
                     If infile.EndsWith(".ninjaplugin.dll") Then
-                        Dim plugin_name As System.Reflection.Assembly = System.Reflection.Assembly.LoadFrom(infile)
+                        Dim plugin_assembly As System.Reflection.Assembly = System.Reflection.Assembly.LoadFrom(infile)
                         Dim current_folder As String = System.IO.Path.GetDirectoryName(infile)
                         current_folder.Trim("\")
                         ' This keeps the last path segment, e.g. ...\plugins\Foo gives "Foo".
                         current_folder = current_folder.Remove(0, current_folder.LastIndexOf(System.IO.Path.DirectorySeparatorChar) + 1)
-                        Dim plugin_folder As String = plugin_name.ToString()
+                        Dim plugin_full_name As String = plugin_assembly.ToString()
 
                         ' Assembly.ToString() gives the full name. The text before its first comma
                         ' is the simple name, used when the plugin sits directly in the plugins
                         ' folder.
                         If current_folder = "plugins" Then
                             'this is located in the root of the plugins folder, take the name from the assembly
-                            current_folder = plugin_folder.Substring(0, plugin_folder.IndexOf(","))
+                            current_folder = plugin_full_name.Substring(0, plugin_full_name.IndexOf(","))
                         End If
 
                         ' A plugin without a matching .png beside it is not listed at all. The
                         ' full assembly name serves as both the image key and the item's image,
                         ' which is read into memory once, so the file is not kept open.
                         If System.IO.File.Exists(infile.Replace(".dll", ".png")) Then
-                            If Not ExecutableImages.Images.ContainsKey(plugin_folder) Then
+                            If Not ExecutableImages.Images.ContainsKey(plugin_full_name) Then
                                 Dim plugin_icon As Bitmap = Image.FromStream(New System.IO.MemoryStream(System.IO.File.ReadAllBytes(infile.Replace(".dll", ".png"))))
-                                ExecutableImages.Images.Add(plugin_folder, plugin_icon)
+                                ExecutableImages.Images.Add(plugin_full_name, plugin_icon)
                             End If
-                            lvTools.Items.Add(current_folder, plugin_folder)
+                            lvTools.Items.Add(current_folder, plugin_full_name)
                         End If
                     End If
                 Next
@@ -599,15 +595,11 @@ Partial Public Class UI
 
         Dim assem As System.Reflection.Assembly
         assem = System.Reflection.Assembly.LoadFrom(assembly_path)
-        Dim frm_name As String = assem.GetName.Name.ToString
+        Dim frm_name As String = assem.GetName.Name
         ' The form type is expected to be named Name.Name after the assembly, e.g. Foo.Foo in
         ' Foo.dll. CreateInstance returns Nothing when that type is missing, so the property set
         ' below throws and the catch retries with Name.Form1.
-        Dim fmrObject As Object = assem.CreateInstance(frm_name & "." & frm_name)
-
-
-        Dim assembly_form As New System.Windows.Forms.Form
-        assembly_form = fmrObject
+        Dim assembly_form As System.Windows.Forms.Form = assem.CreateInstance(frm_name & "." & frm_name)
 
         Try
             ' A Form must stop being top-level before it can be added to another control's
@@ -627,7 +619,7 @@ Partial Public Class UI
 
     End Sub
 
-    Private Sub OptionsTabControl_SelectedTabChanged(ByVal sender As Object, ByVal e As DevComponents.DotNetBar.SuperTabStripSelectedTabChangedEventArgs) Handles OptionsTabsControl.SelectedTabChanged
+    Private Sub OptionsTabsControl_SelectedTabChanged(ByVal sender As Object, ByVal e As DevComponents.DotNetBar.SuperTabStripSelectedTabChangedEventArgs) Handles OptionsTabsControl.SelectedTabChanged
 
         If tabSettings.IsSelected Then
             btnSaveLang.Enabled = False
@@ -683,8 +675,8 @@ Partial Public Class UI
         Try
             ' Plugin forms are closed before the collection is cleared, so each gets its Close
             ' handling.
-            For Each fmrhost As System.Windows.Forms.Form In lvTools.Controls
-                fmrhost.Close()
+            For Each plugin_form As System.Windows.Forms.Form In lvTools.Controls
+                plugin_form.Close()
             Next
             lvTools.Controls.Clear()
         Catch ex As Exception
@@ -730,8 +722,7 @@ Partial Public Class UI
         Dim ofd As New OpenFileDialog
         ofd.Filter = "All Files| *.*"
 
-        Dim dialog As DialogResult = ofd.ShowDialog
-        If dialog = Windows.Forms.DialogResult.OK Then
+        If ofd.ShowDialog = Windows.Forms.DialogResult.OK Then
             On Error Resume Next
             lbIgnore.Items.Add(ofd.FileName)
         End If
@@ -748,10 +739,8 @@ Partial Public Class UI
     Private Sub btnAddFolder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddFolder.Click
 
         Dim fdb As New System.Windows.Forms.FolderBrowserDialog
-        Dim result As DialogResult = fdb.ShowDialog()
-
-        If result = Windows.Forms.DialogResult.OK Then
-            lbIgnore.Items.Add(fdb.SelectedPath.ToString)
+        If fdb.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            lbIgnore.Items.Add(fdb.SelectedPath)
         End If
 
     End Sub

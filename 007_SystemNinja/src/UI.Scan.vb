@@ -213,11 +213,11 @@ Partial Public Class UI
 
     ''' <summary>
     ''' Walks depth-first. Each subfolder is tested against the folder rules and then recursed into,
-    ''' and only after that are the files directly in rootFolder that match fileExtension tested. An
+    ''' and only after that are the files directly in rootFolder that match searchPattern tested. An
     ''' exception stops the rest of this folder only; the caller has its own Try and goes on with
     ''' the next sibling.
     ''' </summary>
-    Private Sub ScanFiles(ByVal rootFolder As String, ByVal fileExtension As String)
+    Private Sub ScanFiles(ByVal rootFolder As String, ByVal searchPattern As String)
         Try
             'scan folders 
             For Each subdirectory As String In Directory.GetDirectories(rootFolder)
@@ -278,7 +278,7 @@ Partial Public Class UI
                     End If
                 End If
                 '######################## subfolders ################################
-                ScanFiles(subdirectory, fileExtension)
+                ScanFiles(subdirectory, searchPattern)
                 ' Cancellation is checked only after a subfolder's whole recursion returns, so a
                 ' request takes effect once the current subtree is done. Exiting here skips this
                 ' folder's own files and its progress post, and each caller up the chain sees the
@@ -289,7 +289,7 @@ Partial Public Class UI
                 End If
             Next
             '######################### loop through files ##############################
-            For Each file As String In Directory.GetFiles(rootFolder, fileExtension)
+            For Each file As String In Directory.GetFiles(rootFolder, searchPattern)
                 ' Counts every file matching the pattern, junk or not. This is the total sent to
                 ' the progress bar, not the number of junk entries. ScanFiles only ever increments
                 ' it.
@@ -407,12 +407,12 @@ Partial Public Class UI
             parse_winapp(ApplicationDirectory + "\scripts\winapp2.rules")
         End If
         '#################### collect the user's included entries ############################
-        Dim include_scripts_as_array As New List(Of String)
+        Dim include_scripts As New List(Of String)
         ' The items are copied into a list so the script lines can be appended and both sets
         ' parsed by one loop.
         If lbInclude.Items.Count > 0 Then
             For Each include In lbInclude.Items
-                include_scripts_as_array.Add(include)
+                include_scripts.Add(include)
             Next
         End If
 
@@ -424,8 +424,7 @@ Partial Public Class UI
                     ' Peek returns -1 at the end of the stream, so every line, empty ones
                     ' included, is added.
                     Do While appincludes.Peek() > -1
-                        Dim line_read As String = appincludes.ReadLine().ToString()
-                        include_scripts_as_array.Add(line_read.Replace("<username>", Environment.UserName))
+                        include_scripts.Add(appincludes.ReadLine().Replace("<username>", Environment.UserName))
                     Loop
                     appincludes.Close()
                 End If
@@ -436,7 +435,7 @@ Partial Public Class UI
 
 
         '#################### parse included entries ############################
-        For Each scan_line In include_scripts_as_array
+        For Each scan_line In include_scripts
             ' The tag includes its trailing space. The path is the line with the tag removed, and
             ' it is added only if the file exists at scan time.
             If scan_line.StartsWith("[FILE] ") Then

@@ -13,23 +13,23 @@ Public Class WinappParser
     ''' </summary>
     Public Sub New(ByVal winapp_path As String)
         Try
-            Dim tempString As String = ""
-            Dim tempLine As String
-            Dim winappObj As IO.StreamReader = New IO.StreamReader(winapp_path)
-            Do While winappObj.Peek > -1
-                tempLine = winappObj.ReadLine.ToString
-                If tempLine = "" Then
+            Dim entry As String = ""
+            Dim line As String
+            Dim reader As IO.StreamReader = New IO.StreamReader(winapp_path)
+            Do While reader.Peek > -1
+                line = reader.ReadLine
+                If line = "" Then
                     ' Each line was added with a newline in front of it, so trimming drops the
                     ' leading one.
-                    tempString = tempString.Trim
-                    winapp_entries.Add(tempString)
+                    entry = entry.Trim
+                    winapp_entries.Add(entry)
                     Application.DoEvents()
-                    tempString = ""
+                    entry = ""
                 Else
-                    tempString &= Environment.NewLine & tempLine
+                    entry &= Environment.NewLine & line
                 End If
             Loop
-            winappObj.Close()
+            reader.Close()
         Catch ex As Exception
             write_error(ex)
         End Try

@@ -2,14 +2,14 @@ Public Class frmAbout
     Dim doDrag As Boolean
     Dim x, y As Integer
 
-    Private Sub Panel5_Down(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Panel2.MouseDown
+    Private Sub Panel2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Panel2.MouseDown
         doDrag = True
         ' Cursor offset from the form's corner at press time, subtracted on move so the grabbed
         ' point stays under the cursor.
         x = Cursor.Position.X - Me.Left
         y = Cursor.Position.Y - Me.Top
     End Sub
-    Private Sub Panel4_Move(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Panel2.MouseMove
+    Private Sub Panel2_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Panel2.MouseMove
         If doDrag Then
             ' Screen coordinates, because e.X and e.Y are relative to the panel, which moves with
             ' the form.
@@ -17,11 +17,11 @@ Public Class frmAbout
             Me.Left = Cursor.Position.X - x
         End If
     End Sub
-    Private Sub Panel4_Drop(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Panel2.MouseUp
+    Private Sub Panel2_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Panel2.MouseUp
         doDrag = False
     End Sub
 
-    Private Sub ButtonX1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
+    Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
         Me.Close()
     End Sub
 

@@ -16,7 +16,7 @@ Public Class frmBrowserRunning
     End Sub
 
 
-    Private Sub closingform() Handles MyBase.FormClosing
+    Private Sub frmBrowserRunning_FormClosing() Handles MyBase.FormClosing
         Me.Dispose()
     End Sub
 

@@ -4,24 +4,22 @@ Imports System.Runtime.InteropServices
 ''' </summary>
 Public Class frmDriveSelector
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmDriveSelector_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         lbDrives.Items.Clear()
         lbDrives.Columns.Clear()
         lbDrives.Columns.Add(get_string("Select the drives you wish to scan.", ""), CInt(lbDrives.Width * 0.9), HorizontalAlignment.Left)
         Me.Text = get_string("Scan For Junk", "")
         ' Get a string array of the drive names.
-        Dim strDriveLetters() As String = System.IO.Directory.GetLogicalDrives()
-        For Each s As String In strDriveLetters
+        For Each s As String In System.IO.Directory.GetLogicalDrives()
             ' Go ahead and append.
             Dim shinfo As New SHFILEINFO()
             lbDrives.SmallImageList = ImageList1
             lbDrives.LargeImageList = ImageList1
             shinfo.szDisplayName = New [String](ChrW(0), 260)
             shinfo.szTypeName = New [String](ChrW(0), 80)
-            ' &H101 is SHGFI_ICON Or SHGFI_SMALLICON, giving a 16x16 icon to match ImageList1.
-            SHGetFileInfo(s, 0, shinfo, Marshal.SizeOf(shinfo), &H101)
-            Dim myIcon As System.Drawing.Icon = System.Drawing.Icon.FromHandle(shinfo.hIcon)
-            ImageList1.Images.Add(myIcon)
+            ' A 16x16 icon, to match ImageList1.
+            SHGetFileInfo(s, 0, shinfo, Marshal.SizeOf(shinfo), SHGFI_ICON Or SHGFI_SMALLICON)
+            ImageList1.Images.Add(System.Drawing.Icon.FromHandle(shinfo.hIcon))
             ' nIndex must stay equal to the image just added, so item and icon line up.
             lbDrives.Items.Add(s, nIndex)
             nIndex += 1

@@ -9,17 +9,16 @@ Public Class frmIgnoreScripts
         ' Without a scripts folder the list stays empty.
         If Directory.Exists(ApplicationDirectory & "\scripts") = False Then Exit Sub
         ' Now proceed to grab the data.
-        Dim strFilesIni() As String = Directory.GetFiles(ApplicationDirectory & "\scripts", "*.ini", SearchOption.AllDirectories)
         Dim s As String, strHeader As String = Nothing, line As String
         Dim strLine As String
         Dim lv As ListViewItem
         Dim strArray(0) As String
-        For Each s In strFilesIni
+        For Each s In Directory.GetFiles(ApplicationDirectory & "\scripts", "*.ini", SearchOption.AllDirectories)
             Dim r As StreamReader = New StreamReader(s)
             ' read each line of the file until the end 
             While (r.Peek() > -1)
                 ' read out each line from the textfile 
-                line = r.ReadLine().ToString()
+                line = r.ReadLine()
                 ' Section Header?
                 If line.EndsWith("*]") = True Then
                     ' A header ending in "*]" names the program, so "[Foo*]" gives "Foo"; that

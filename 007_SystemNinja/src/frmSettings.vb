@@ -98,7 +98,7 @@ Public Class frmSettings
 
         If folderBox.ShowDialog = DialogResult.OK Then
 
-            lbIgnore.Items.Add(folderBox.SelectedPath.ToString)
+            lbIgnore.Items.Add(folderBox.SelectedPath)
 
         End If
 
@@ -152,7 +152,7 @@ Public Class frmSettings
 
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
 
-        Dim selectedLanguage As String = language
+        Dim old_language As String = language
 
 
         ' The new language is stored before the comparison, so even the restart branch keeps the
@@ -161,10 +161,10 @@ Public Class frmSettings
 
         ' Switching away from English translates the open UI in place. Switching from any other
         ' language, even back to English, needs a restart.
-        If selectedLanguage = language Then
+        If old_language = language Then
             Me.Close()
         Else
-            If selectedLanguage = "English" Then
+            If old_language = "English" Then
                 translate_strings()
                 Me.Close()
             Else

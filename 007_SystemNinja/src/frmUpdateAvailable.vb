@@ -40,14 +40,14 @@ Public Class frmUpdateAvailable
         ' Shown first so the slide is visible; StartPosition is Manual, so Location is kept.
         Me.Visible = True
 
-        Dim x4 As Integer = Screen.PrimaryScreen.WorkingArea.Width
-        Dim y4 As Integer = Screen.PrimaryScreen.WorkingArea.Height - Me.Height
+        Dim x As Integer = Screen.PrimaryScreen.WorkingArea.Width
+        Dim y As Integer = Screen.PrimaryScreen.WorkingArea.Height - Me.Height
 
         ' Slides left one pixel per step until flush with the right edge, e.g. area 1920, form 320
         ' wide: x 1920 down to 1600.
-        While x4 <> Screen.PrimaryScreen.WorkingArea.Width - Me.Width
-            x4 -= 1
-            Me.Location = New Point(x4, y4)
+        While x <> Screen.PrimaryScreen.WorkingArea.Width - Me.Width
+            x -= 1
+            Me.Location = New Point(x, y)
         End While
     End Sub
 

@@ -37,8 +37,7 @@ Module routine_startup_data
             If item.ItemName = item_name Then Exit Sub
         Next
 
-        Dim new_item As New StartupItem(item_name, run_type, item_data)
-        startup_item_list.Add(new_item)
+        startup_item_list.Add(New StartupItem(item_name, run_type, item_data))
     End Sub
 
     ''' <summary>
@@ -296,9 +295,7 @@ Module routine_startup_data
             End If
 
             If Directory.Exists("C:\Windows\System32\Tasks") Then
-                Dim files() As String = Directory.GetFiles("C:\Windows\System32\Tasks", "*", SearchOption.AllDirectories)
-
-                For Each foundFile As String In files
+                For Each foundFile As String In Directory.GetFiles("C:\Windows\System32\Tasks", "*", SearchOption.AllDirectories)
 
                     ' The match is case-sensitive and applies at any depth, so every task under a
                     ' folder named Microsoft is left out.

@@ -6,7 +6,7 @@ Module routines_interface
     ''' "&lt; " for descending) and re-sorts the list by that column.
     ''' </summary>
     Public Sub sort_listview(ByVal ctrl As ListView, ByVal e As System.Windows.Forms.ColumnClickEventArgs)
-        Dim clickedCol As ColumnHeader = CType(ctrl.Columns(e.Column), ColumnHeader)
+        Dim clickedCol As ColumnHeader = ctrl.Columns(e.Column)
         Dim sortOrd As SortOrder
         If (m_SortingColumn Is Nothing) Then
             sortOrd = SortOrder.Ascending

@@ -34,7 +34,7 @@ Module routines_language
 
                 While (file_reader.Peek() > -1)
 
-                    line_of_text = file_reader.ReadLine().ToString()
+                    line_of_text = file_reader.ReadLine()
                     If Not line_of_text.StartsWith("//*") Then
                         current_language_array.Add(line_of_text)
                     End If
@@ -106,12 +106,12 @@ Module routines_language
     End Sub
 
     Public Sub TranslateControl(Ctrl As Control)
-        For Each TopLevel As Control In Ctrl.Controls
+        For Each child As Control In Ctrl.Controls
             ' Empty captions are skipped. Double spaces are removed before lookup, so "Scan
             ' Folder" is looked up as "ScanFolder". The result is written back even when no
             ' translation exists.
-            If TopLevel.Text <> "" Then TopLevel.Text = get_string(TopLevel.Text.Replace("  ", ""))
-            TranslateControl(TopLevel)
+            If child.Text <> "" Then child.Text = get_string(child.Text.Replace("  ", ""))
+            TranslateControl(child)
         Next
     End Sub
 

@@ -19,7 +19,7 @@ Module routines_ninjascript
                 Dim scriptName As String = get_string("NinjaScript Entry")
                 script = New IO.StreamReader(scriptFile)
                 While script.Peek > -1
-                    Dim cmd As String = script.ReadLine.ToString
+                    Dim cmd As String = script.ReadLine
 
                     If cmd.StartsWith("#ScriptName:") Then
                         scriptName = cmd.Replace("#ScriptName:", "")

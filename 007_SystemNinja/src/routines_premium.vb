@@ -22,7 +22,7 @@ Module routines_premium
                 ' Each line is checked against every key, so a later AppName or Theme line
                 ' overrides an earlier one.
                 While FileReader.Peek() > -1
-                    Dim Line As String = FileReader.ReadLine.ToString
+                    Dim Line As String = FileReader.ReadLine
                     If Line.StartsWith("AppName") Then
                         ' AppName='Cleaner' gives Cleaner: the key is removed and the surrounding
                         ' single quotes are trimmed.

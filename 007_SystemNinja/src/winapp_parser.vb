@@ -17,7 +17,7 @@ Module winapp_parser
             reader = New StreamReader(winfile)
             While reader.Peek() > -1
 
-                line = reader.ReadLine().ToString()
+                line = reader.ReadLine()
                 If line = "" Then
                     entry = entry.Trim
                     parse_entry(entry)
@@ -74,25 +74,25 @@ Module winapp_parser
                     ' gives 6.1 and "10.0.19045.0" gives 10. "|6.1|" requires exactly 6.1, "|6.1"
                     ' requires at most 6.1, and "6.1|" requires at least 6.1. A failed conversion
                     ' is ignored, and the entry carries on with no OS limit.
-                    Dim major_minor_dd As String = Environment.OSVersion.Version.ToString
-                    major_minor_dd = major_minor_dd.Remove(3)
+                    Dim os_version As String = Environment.OSVersion.Version.ToString
+                    os_version = os_version.Remove(3)
                     Dim winapp2_version = line.Replace("DetectOS" & "=", "")
                     If winapp2_version.StartsWith("|") And winapp2_version.EndsWith("|") Then
 
-                        If Not Single.Parse(major_minor_dd.Trim("|"), Globalization.CultureInfo.InvariantCulture) = Single.Parse(winapp2_version.Trim("|"), Globalization.CultureInfo.InvariantCulture) Then
+                        If Not Single.Parse(os_version.Trim("|"), Globalization.CultureInfo.InvariantCulture) = Single.Parse(winapp2_version.Trim("|"), Globalization.CultureInfo.InvariantCulture) Then
                             'skip this line.  OS too old or too new
                             Exit For
                         End If
                     Else
                         If winapp2_version.StartsWith("|") Then
-                            If Single.Parse(major_minor_dd.Trim("|"), Globalization.CultureInfo.InvariantCulture) > Single.Parse(winapp2_version.Trim("|"), Globalization.CultureInfo.InvariantCulture) Then
+                            If Single.Parse(os_version.Trim("|"), Globalization.CultureInfo.InvariantCulture) > Single.Parse(winapp2_version.Trim("|"), Globalization.CultureInfo.InvariantCulture) Then
                                 'skip this line.  OS too new
                                 Exit For
                             End If
                         End If
 
                         If winapp2_version.EndsWith("|") Then
-                            If Single.Parse(major_minor_dd.Trim("|"), Globalization.CultureInfo.InvariantCulture) < Single.Parse(winapp2_version.Trim("|"), Globalization.CultureInfo.InvariantCulture) Then
+                            If Single.Parse(os_version.Trim("|"), Globalization.CultureInfo.InvariantCulture) < Single.Parse(winapp2_version.Trim("|"), Globalization.CultureInfo.InvariantCulture) Then
                                 'skip this line.  OS too old
                                 Exit For
                             End If
@@ -176,10 +176,8 @@ Module winapp_parser
             ' "*\".
             Dim wildcard_section = main_folder.Remove(main_folder.IndexOf("*"))
             If IO.Directory.Exists(wildcard_section) Then
-                Dim subfolders() As String = IO.Directory.GetDirectories(wildcard_section)
-                For Each sub_folder As String In subfolders
-                    Dim subbed_folder As String = main_folder.Replace(wildcard_section & "*", sub_folder)
-                    list_of_dirs.Add(subbed_folder)
+                For Each sub_folder As String In IO.Directory.GetDirectories(wildcard_section)
+                    list_of_dirs.Add(main_folder.Replace(wildcard_section & "*", sub_folder))
                 Next
             End If
         Else
